@@ -1,0 +1,38 @@
+Public Class Form1
+
+    Private cetime As CEDateTime
+    Private doInfiniteloop As Boolean = True
+
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Blocks up to about one second, until the system clock's seconds change, to set the
+        ' offset before Start.
+        CEDateTime.ReNew()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Button1.Text = "Start" Then
+            Button1.Text = "Stop"
+            doInfiniteloop = True
+
+            Dim t As String
+            While doInfiniteloop
+                t = CEDateTime.Now.ToString("yyyy-MM-dd HH:mm:ss:fff")
+                TextBox1.Text = t
+                ' Lets the Stop click run this handler nested; clearing the flag ends this loop.
+                Application.DoEvents()
+            End While
+        Else
+            doInfiniteloop = False
+            Threading.Thread.Sleep(2)
+            Button1.Text = "Start"
+        End If
+    End Sub
+End Class
