@@ -22,6 +22,14 @@ Public Module Helpers
         Return Nothing
     End Function
 
+    ''' <summary>Sets key=value in the current rack file, as a person editing it would.</summary>
+    Public Sub SetRack(key As String, value As String)
+        Dim path As String = Environment.GetEnvironmentVariable("PAC_RACK")
+        Dim lines As List(Of String) = File.ReadAllLines(path).Where(Function(l) Not l.StartsWith(key & "=")).ToList()
+        lines.Add(key & "=" & value)
+        File.WriteAllLines(path, lines)
+    End Sub
+
     Public Function Ctl(form As Control, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
@@ -30,16 +38,42 @@ Public Module Helpers
         CType(Ctl(form, name), Button).PerformClick()
     End Sub
 
-    ''' <summary>Runs action while a timer answers the message box it opens; returns the box's text.</summary>
-    Public Function WithMessageBox(action As Action) As String
+    Public Sub Pick(form As Control, name As String, index As Integer)
+        CType(Ctl(form, name), ComboBox).SelectedIndex = index
+    End Sub
+
+    ''' <summary>Lets the form's timers and the stand-ins' polls run for ms milliseconds.</summary>
+    Public Sub Pause(ms As Integer)
+        Dim until As DateTime = DateTime.Now.AddMilliseconds(ms)
+        While DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>Clicks the button and answers the message box it opens; returns the box's text.</summary>
+    Public Function BoxOf(form As Control, name As String, Optional answer As String = Nothing) As String
+        Return WithMessageBox(Sub() Click(form, name), answer)
+    End Function
+
+    ''' <summary>
+    ''' Runs action while a timer answers the message box it opens (with the button whose text is
+    ''' answer, or by closing it); returns the box's text, or Nothing when no box opened. Mono's
+    ''' message box keeps its text and buttons in the fields msgbox_text and buttons.
+    ''' </summary>
+    Public Function WithMessageBox(action As Action, Optional answer As String = Nothing) As String
         Dim text As String = Nothing
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
                                        If f.GetType().Name.Contains("MessageBox") Then
-                                           text = String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text))
+                                           text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                            timer.Stop()
-                                           f.Close()
+                                           If answer Is Nothing Then
+                                               f.Close()
+                                           Else
+                                               CType(f.GetType().GetField("buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Button()).First(Function(b) b IsNot Nothing AndAlso b.Text = answer).PerformClick()
+                                           End If
                                            Exit For
                                        End If
                                    Next
