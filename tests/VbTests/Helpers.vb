@@ -58,7 +58,7 @@ Public Module Helpers
 
     ''' <summary>
     ''' Runs action while a timer answers the message box it opens (with the button whose text is
-    ''' answer, or by closing it); returns the box's text, or Nothing when no box opened. Mono's
+    ''' answer, or by closing it); returns the boxes' texts joined by |, or Nothing when none opened. Mono's
     ''' message box keeps its text and buttons in the fields msgbox_text and buttons.
     ''' </summary>
     Public Function WithMessageBox(action As Action, Optional answer As String = Nothing) As String
@@ -67,8 +67,7 @@ Public Module Helpers
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
                                        If f.GetType().Name.Contains("MessageBox") Then
-                                           text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                                           timer.Stop()
+                                           text &= If(text Is Nothing, "", "|") & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                            If answer Is Nothing Then
                                                f.Close()
                                            Else
