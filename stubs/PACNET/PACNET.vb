@@ -26,6 +26,11 @@ Namespace PACNET
             Return Last
         End Function
 
+        ''' <summary>The last error of the interrupt card calls (pac_i8048WNet).</summary>
+        Public Shared Function pac_GetLastError() As UInteger
+            Return Last
+        End Function
+
         ''' <summary>Records the error and returns False, for the calls that fail with it.</summary>
         Friend Shared Function Fail(code As ErrCode) As Boolean
             Last = code
@@ -95,6 +100,15 @@ Namespace PACNET
             Array.Copy(bytes, response, CInt(Math.Min(Math.Min(bytes.Length, responseLength), response.Length)))
             Return True
         End Function
+    End Class
+
+    Public Class Backplane
+        ''' <summary>The backplane's interrupt retrigger setting, as last set.</summary>
+        Friend Shared Retrigger As Byte
+
+        Public Shared Sub pac_EnableRetrigger(value As Byte)
+            Retrigger = value
+        End Sub
     End Class
 
     Public Class Sys
