@@ -209,7 +209,7 @@ Public Partial Class Form1
 	''' is an output). The output checkbox keeps its checked state when the channel goes back to
 	''' input.
 	''' </summary>
-	Private Sub chkDO0_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO0_Config.CheckStateChanged
+	Private Sub chkDO0_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO0_Config.CheckedChanged
 		If chkDO0_Config.Checked = True Then
 			DO_Config(slot, 0, 1)
 			ptbDI0.Visible = False
@@ -221,7 +221,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO1_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO1_Config.CheckStateChanged
+	Private Sub chkDO1_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO1_Config.CheckedChanged
 		If chkDO1_Config.Checked = True Then
 			DO_Config(slot, 1, 1)
 			ptbDI1.Visible = False
@@ -233,7 +233,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO2_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO2_Config.CheckStateChanged
+	Private Sub chkDO2_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO2_Config.CheckedChanged
 		If chkDO2_Config.Checked = True Then
 			DO_Config(slot, 2, 1)
 			ptbDI2.Visible = False
@@ -245,7 +245,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO3_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO3_Config.CheckStateChanged
+	Private Sub chkDO3_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO3_Config.CheckedChanged
 		If chkDO3_Config.Checked = True Then
 			DO_Config(slot, 3, 1)
 			ptbDI3.Visible = False
@@ -257,7 +257,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO4_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO4_Config.CheckStateChanged
+	Private Sub chkDO4_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO4_Config.CheckedChanged
 		If chkDO4_Config.Checked = True Then
 			DO_Config(slot, 4, 1)
 			ptbDI4.Visible = False
@@ -269,7 +269,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO5_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO5_Config.CheckStateChanged
+	Private Sub chkDO5_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO5_Config.CheckedChanged
 		If chkDO5_Config.Checked = True Then
 			DO_Config(slot, 5, 1)
 			ptbDI5.Visible = False
@@ -281,7 +281,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO6_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO6_Config.CheckStateChanged
+	Private Sub chkDO6_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO6_Config.CheckedChanged
 		If chkDO6_Config.Checked = True Then
 			DO_Config(slot, 6, 1)
 			ptbDI6.Visible = False
@@ -293,7 +293,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO7_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO7_Config.CheckStateChanged
+	Private Sub chkDO7_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO7_Config.CheckedChanged
 		If chkDO7_Config.Checked = True Then
 			DO_Config(slot, 7, 1)
 			ptbDI7.Visible = False
@@ -305,7 +305,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 	
-	Private Sub chkDO8_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO8_Config.CheckStateChanged
+	Private Sub chkDO8_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO8_Config.CheckedChanged
 		If chkDO8_Config.Checked = True Then
 			DO_Config(slot, 8, 1)
 			ptbDI8.Visible = False
@@ -317,7 +317,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO9_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO9_Config.CheckStateChanged
+	Private Sub chkDO9_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO9_Config.CheckedChanged
 		If chkDO9_Config.Checked = True Then
 			DO_Config(slot, 9, 1)
 			ptbDI9.Visible = False
@@ -329,7 +329,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO10_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO10_Config.CheckStateChanged
+	Private Sub chkDO10_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO10_Config.CheckedChanged
 		If chkDO10_Config.Checked = True Then
 			DO_Config(slot, 10, 1)
 			ptbDI10.Visible = False
@@ -341,7 +341,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO11_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO11_Config.CheckStateChanged
+	Private Sub chkDO11_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO11_Config.CheckedChanged
 		If chkDO11_Config.Checked = True Then
 			DO_Config(slot, 11, 1)
 			ptbDI11.Visible = False
@@ -353,7 +353,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO12_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO12_Config.CheckStateChanged
+	Private Sub chkDO12_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO12_Config.CheckedChanged
 		If chkDO12_Config.Checked = True Then
 			DO_Config(slot, 12, 1)
 			ptbDI12.Visible = False
@@ -365,7 +365,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO13_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO13_Config.CheckStateChanged
+	Private Sub chkDO13_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO13_Config.CheckedChanged
 		If chkDO13_Config.Checked = True Then
 			DO_Config(slot, 13, 1)
 			ptbDI13.Visible = False
@@ -377,7 +377,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO14_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO14_Config.CheckStateChanged
+	Private Sub chkDO14_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO14_Config.CheckedChanged
 		If chkDO14_Config.Checked = True Then
 			DO_Config(slot, 14, 1)
 			ptbDI14.Visible = False
@@ -389,7 +389,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO15_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO15_Config.CheckStateChanged
+	Private Sub chkDO15_Config_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO15_Config.CheckedChanged
 		If chkDO15_Config.Checked = True Then
 			DO_Config(slot, 15, 1)
 			ptbDI15.Visible = False
@@ -402,7 +402,7 @@ Public Partial Class Form1
 	End Sub
 
 	''' <summary>
-	''' Setting Checked raises CheckStateChanged even from code, so each box that changes does its
+	''' Setting Checked raises CheckedChanged even from code, so each box that changes does its
 	''' own register read and write through DO_Config. Boxes already checked raise no event and
 	''' cause no write.
 	''' </summary>
@@ -481,7 +481,7 @@ Public Partial Class Form1
 	''' The checkbox state is the requested output level: checked writes 1 and unchecked writes 0
 	''' for that channel.
 	''' </summary>
-	Private Sub chkDO0_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO0.CheckStateChanged
+	Private Sub chkDO0_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO0.CheckedChanged
 		If chkDO0.Checked = True Then
 			DO_Bit(slot, 0, 1)
 		Else
@@ -489,7 +489,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO1_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO1.CheckStateChanged
+	Private Sub chkDO1_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO1.CheckedChanged
 		If chkDO1.Checked = True Then
 			DO_Bit(slot, 1, 1)
 		Else
@@ -497,7 +497,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO2_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO2.CheckStateChanged
+	Private Sub chkDO2_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO2.CheckedChanged
 		If chkDO2.Checked = True Then
 			DO_Bit(slot, 2, 1)
 		Else
@@ -505,7 +505,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO3_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO3.CheckStateChanged
+	Private Sub chkDO3_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO3.CheckedChanged
 		If chkDO3.Checked = True Then
 			DO_Bit(slot, 3, 1)
 		Else
@@ -513,7 +513,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO4_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO4.CheckStateChanged
+	Private Sub chkDO4_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO4.CheckedChanged
 		If chkDO4.Checked = True Then
 			DO_Bit(slot, 4, 1)
 		Else
@@ -521,7 +521,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO5_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO5.CheckStateChanged
+	Private Sub chkDO5_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO5.CheckedChanged
 		If chkDO5.Checked = True Then
 			DO_Bit(slot, 5, 1)
 		Else
@@ -529,7 +529,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO6_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO6.CheckStateChanged
+	Private Sub chkDO6_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO6.CheckedChanged
 		If chkDO6.Checked = True Then
 			DO_Bit(slot, 6, 1)
 		Else
@@ -537,7 +537,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO7_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO7.CheckStateChanged
+	Private Sub chkDO7_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO7.CheckedChanged
 		If chkDO7.Checked = True Then
 			DO_Bit(slot, 7, 1)
 		Else
@@ -545,7 +545,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 	
-	Private Sub chkDO8_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO8.CheckStateChanged
+	Private Sub chkDO8_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO8.CheckedChanged
 		If chkDO8.Checked = True Then
 			DO_Bit(slot, 8, 1)
 		Else
@@ -553,7 +553,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO9_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO9.CheckStateChanged
+	Private Sub chkDO9_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO9.CheckedChanged
 		If chkDO9.Checked = True Then
 			DO_Bit(slot, 9, 1)
 		Else
@@ -561,7 +561,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO10_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO10.CheckStateChanged
+	Private Sub chkDO10_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO10.CheckedChanged
 		If chkDO10.Checked = True Then
 			DO_Bit(slot, 10, 1)
 		Else
@@ -569,7 +569,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO11_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO11.CheckStateChanged
+	Private Sub chkDO11_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO11.CheckedChanged
 		If chkDO11.Checked = True Then
 			DO_Bit(slot, 11, 1)
 		Else
@@ -577,7 +577,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO12_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO12.CheckStateChanged
+	Private Sub chkDO12_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO12.CheckedChanged
 		If chkDO12.Checked = True Then
 			DO_Bit(slot, 12, 1)
 		Else
@@ -585,7 +585,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO13_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO13.CheckStateChanged
+	Private Sub chkDO13_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO13.CheckedChanged
 		If chkDO13.Checked = True Then
 			DO_Bit(slot, 13, 1)
 		Else
@@ -593,7 +593,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO14_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO14.CheckStateChanged
+	Private Sub chkDO14_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO14.CheckedChanged
 		If chkDO14.Checked = True Then
 			DO_Bit(slot, 14, 1)
 		Else
@@ -601,7 +601,7 @@ Public Partial Class Form1
 		End If
 	End Sub
 
-	Private Sub chkDO15_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO15.CheckStateChanged
+	Private Sub chkDO15_CheckStateChanged(sender As Object, e As EventArgs) Handles chkDO15.CheckedChanged
 		If chkDO15.Checked = True Then
 			DO_Bit(slot, 15, 1)
 		Else
@@ -610,7 +610,7 @@ Public Partial Class Form1
 	End Sub
 
 	''' <summary>
-	''' Disabled boxes still raise CheckStateChanged when set from code. These writes therefore also
+	''' Disabled boxes still raise CheckedChanged when set from code. These writes therefore also
 	''' reach channels that are currently inputs.
 	''' </summary>
 	Private Sub btnSelectAll_DOWrite_Click(sender As Object, e As EventArgs) Handles btnSelectAll_DOWrite.Click
