@@ -39,7 +39,7 @@ Namespace Simulation
                 If p <> loadedPath OrElse stamp <> loadedStamp Then
                     Values.Clear()
                     If info.Exists Then
-                        For Each line As String In File.ReadAllLines(p)
+                        For Each line As String In ReadLines(p)
                             Dim eq As Integer = line.IndexOf("="c)
                             If eq > 0 AndAlso Not line.StartsWith("#") Then Values(line.Substring(0, eq).Trim()) = line.Substring(eq + 1).Trim()
                         Next
@@ -73,15 +73,25 @@ Namespace Simulation
             Return Text(key) <> ""
         End Function
 
+        ''' <summary>The file's lines, read without keeping others from writing or replacing it.</summary>
+        Private Function ReadLines(p As String) As String()
+            Using reader As New StreamReader(New FileStream(p, FileMode.Open, FileAccess.Read, FileShare.ReadWrite Or FileShare.Delete))
+                Dim text As String = reader.ReadToEnd().TrimEnd(ControlChars.Cr, ControlChars.Lf)
+                Return If(text = "", New String() {}, text.Split({vbCrLf, vbLf}, StringSplitOptions.None))
+            End Using
+        End Function
+
         ''' <summary>Writes key=value to the file, replacing its line or adding one, keeping the others.</summary>
         Friend Sub SetValue(key As String, value As String)
             SyncLock Gate
                 Dim p As String = FilePath()
                 Dim lines As New List(Of String)
-                If File.Exists(p) Then lines.AddRange(File.ReadAllLines(p))
-                Dim i As Integer = lines.FindIndex(Function(l) Not l.StartsWith("#") AndAlso l.StartsWith(key & "="))
+                If File.Exists(p) Then lines.AddRange(ReadLines(p))
+                Dim i As Integer = lines.FindLastIndex(Function(l) Not l.StartsWith("#") AndAlso l.StartsWith(key & "="))
                 If i >= 0 Then lines(i) = key & "=" & value Else lines.Add(key & "=" & value)
-                File.WriteAllLines(p, lines)
+                ' Written beside it and renamed over it, so that no reader sees half a file.
+                File.WriteAllLines(p & ".tmp", lines)
+                If File.Exists(p) Then File.Replace(p & ".tmp", p, Nothing) Else File.Move(p & ".tmp", p)
                 Values(key) = value
             End SyncLock
         End Sub
@@ -97,6 +107,12 @@ Namespace Simulation
         ''' <summary>The key of a slot's setting: SlotKey(3, "do") is "slot3.do".</summary>
         Friend Function SlotKey(slot As Integer, name As String) As String
             Return "slot" & slot & "." & name
+        End Function
+
+        ''' <summary>True when the slot holds a module whose name starts with prefix ("8024" for 8024W).</summary>
+        Friend Function HasModule(slot As Integer, prefix As String) As Boolean
+            Sync()
+            Return Text(SlotKey(slot, "module")).StartsWith(prefix)
         End Function
 
         Friend Function GetState(Of T)(key As String, def As T) As T

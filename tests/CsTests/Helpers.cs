@@ -20,16 +20,24 @@ namespace CsTests
             Environment.SetEnvironmentVariable("PAC_RACK", path);
         }
 
+        /// <summary>The rack file's lines, read without keeping the stand-ins from replacing it.</summary>
+        static string[] RackLines()
+        {
+            using (var reader = new StreamReader(new FileStream(Environment.GetEnvironmentVariable("PAC_RACK"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite | FileShare.Delete)))
+                return reader.ReadToEnd().Split(new[] { '\n' }, StringSplitOptions.RemoveEmptyEntries);
+        }
+
         /// <summary>The value of key in the current rack file, or null.</summary>
         public static string RackValue(string key) =>
-            File.ReadAllLines(Environment.GetEnvironmentVariable("PAC_RACK"))
+            RackLines()
                 .Where(l => l.StartsWith(key + "=")).Select(l => l.Substring(key.Length + 1)).FirstOrDefault();
 
         /// <summary>Sets key=value in the current rack file, as a person editing it would.</summary>
         public static void SetRack(string key, string value)
         {
             string path = Environment.GetEnvironmentVariable("PAC_RACK");
-            File.WriteAllLines(path, File.ReadAllLines(path).Where(l => !l.StartsWith(key + "=")).Concat(new[] { key + "=" + value }));
+            File.WriteAllLines(path + ".edit", RackLines().Where(l => !l.StartsWith(key + "=")).Concat(new[] { key + "=" + value }));
+            File.Replace(path + ".edit", path, null);
         }
 
         public static Control Ctl(Control form, string name) => form.Controls.Find(name, true)[0];
@@ -41,6 +49,25 @@ namespace CsTests
         {
             DateTime until = DateTime.Now.AddMilliseconds(ms);
             while (DateTime.Now < until) { Application.DoEvents(); System.Threading.Thread.Sleep(10); }
+        }
+
+        /// <summary>
+        /// Clicks the button that ends the program (Application.Exit), answering the message box it
+        /// opens when answer is given, and checks that the form closed. Under Mono, Exit leaves a quit message that would end the next modal loop (a
+        /// later test's message box), so a short dialog takes it.
+        /// </summary>
+        public static void ClickExit(Form form, string name, string answer = null)
+        {
+            if (answer == null) Click(form, name); else BoxOf(form, name, answer);
+            Assert.False(form.Visible);
+            using (var dialog = new Form())
+            {
+                var timer = new Timer { Interval = 50 };
+                timer.Tick += (s, e) => dialog.Close();
+                timer.Start();
+                dialog.ShowDialog();
+                timer.Stop();
+            }
         }
 
         /// <summary>

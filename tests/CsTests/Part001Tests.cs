@@ -49,9 +49,8 @@ namespace CsTests
                 Assert.Contains("Do you want to reboot now?", BoxOf(f, "button4", "No"));
                 Assert.Equal("0xFF", RackValue("slot0.do.poweron"));
                 Assert.Null(RackValue("slot0.do"));
-                BoxOf(f, "button4", "Yes");
+                ClickExit(f, "button4", "Yes");
                 Assert.Equal("0xFF", RackValue("slot0.do"));
-                Assert.False(f.Visible);
             }
         }
 

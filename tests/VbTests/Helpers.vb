@@ -14,9 +14,16 @@ Public Module Helpers
         Return path
     End Function
 
+    ''' <summary>The rack file's lines, read without keeping the stand-ins from replacing it.</summary>
+    Private Function RackLines() As String()
+        Using reader As New StreamReader(New FileStream(Environment.GetEnvironmentVariable("PAC_RACK"), FileMode.Open, FileAccess.Read, FileShare.ReadWrite Or FileShare.Delete))
+            Return reader.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
     ''' <summary>The value of key in the current rack file, or Nothing.</summary>
     Public Function RackValue(key As String) As String
-        For Each line As String In File.ReadAllLines(Environment.GetEnvironmentVariable("PAC_RACK"))
+        For Each line As String In RackLines()
             If line.StartsWith(key & "=") Then Return line.Substring(key.Length + 1)
         Next
         Return Nothing
@@ -25,9 +32,10 @@ Public Module Helpers
     ''' <summary>Sets key=value in the current rack file, as a person editing it would.</summary>
     Public Sub SetRack(key As String, value As String)
         Dim path As String = Environment.GetEnvironmentVariable("PAC_RACK")
-        Dim lines As List(Of String) = File.ReadAllLines(path).Where(Function(l) Not l.StartsWith(key & "=")).ToList()
+        Dim lines As List(Of String) = RackLines().Where(Function(l) Not l.StartsWith(key & "=")).ToList()
         lines.Add(key & "=" & value)
-        File.WriteAllLines(path, lines)
+        File.WriteAllLines(path & ".edit", lines)
+        File.Replace(path & ".edit", path, Nothing)
     End Sub
 
     Public Function Ctl(form As Control, name As String) As Control
@@ -49,6 +57,24 @@ Public Module Helpers
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End While
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the button that ends the program (Application.Exit), answering the message box it
+    ''' opens when answer is given, and checks that the form closed. Under Mono, Exit leaves a quit
+    ''' message that would end the next modal loop (a later test's message box), so a short dialog
+    ''' takes it.
+    ''' </summary>
+    Public Sub ClickExit(form As Form, name As String, Optional answer As String = Nothing)
+        If answer Is Nothing Then Click(form, name) Else BoxOf(form, name, answer)
+        Assert.False(form.Visible)
+        Using dialog As New Form()
+            Dim timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub() dialog.Close()
+            timer.Start()
+            dialog.ShowDialog()
+            timer.Stop()
+        End Using
     End Sub
 
     ''' <summary>Clicks the button and answers the message box it opens; returns the box's text.</summary>
