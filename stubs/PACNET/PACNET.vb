@@ -419,10 +419,11 @@ Namespace PACNET
         ''' </summary>
         Public Shared Function SetModuleWDTConfig(handle As IntPtr, slot As Integer, enable As Short, timeout As Integer, overwrite As Integer) As Boolean
             If Not Reach(handle, slot) Then Return False
+            ' Refreshed first, so that a poll between these writes finds no stale timeout.
+            Rack.SetState(Key(slot, "wdt.refreshed"), DateTime.UtcNow)
             Rack.SetValue(Key(slot, "wdt.enable"), enable.ToString())
             Rack.SetValue(Key(slot, "wdt.timeout"), timeout.ToString())
             Rack.SetValue(Key(slot, "wdt.overwrite"), overwrite.ToString())
-            Rack.SetState(Key(slot, "wdt.refreshed"), DateTime.UtcNow)
             Return True
         End Function
 
@@ -444,8 +445,8 @@ Namespace PACNET
         ''' <summary>Ends a watchdog timeout, so that the host can write the outputs again.</summary>
         Public Shared Function ResetModuleWDT(handle As IntPtr, slot As Integer) As Boolean
             If Not Reach(handle, slot) Then Return False
-            Rack.SetValue(Key(slot, "wdt.expired"), "0")
             Rack.SetState(Key(slot, "wdt.refreshed"), DateTime.UtcNow)
+            Rack.SetValue(Key(slot, "wdt.expired"), "0")
             Return True
         End Function
 
