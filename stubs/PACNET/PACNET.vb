@@ -181,6 +181,13 @@ Namespace PACNET
             Return True
         End Function
 
+        ''' <summary>Reach for one channel of a module with totalChannels channels of that kind.</summary>
+        Private Shared Function ReachChannel(handle As IntPtr, slot As Integer, kind As String, channel As Integer, totalChannels As Integer) As Boolean
+            If Not Reach(handle, slot, kind, totalChannels) Then Return False
+            If channel < 0 OrElse channel >= totalChannels Then Return ErrHandling.Fail(ErrCode.ChannelMismatch)
+            Return True
+        End Function
+
         Friend Shared Function Channels(slot As Integer, kind As String) As Integer
             Return CInt(Rack.Number(Key(slot, kind & "_channels")))
         End Function
@@ -198,6 +205,7 @@ Namespace PACNET
         ''' is set; ResetModuleWDT ends the timeout.
         ''' </summary>
         Private Shared Function OutputsHeld(slot As Integer) As Boolean
+            CheckWatchdogs()
             If Rack.Number(Key(slot, "wdt.expired")) = 0 OrElse Rack.Number(Key(slot, "wdt.overwrite")) <> 0 Then Return False
             Return Not ErrHandling.Fail(ErrCode.WatchdogTimeout)
         End Function
@@ -212,9 +220,7 @@ Namespace PACNET
         End Function
 
         Public Shared Function ReadDO(handle As IntPtr, slot As Integer, totalChannels As Integer, ByRef value As UInteger) As Boolean
-            If Not Reach(handle, slot, "do", totalChannels) Then Return False
-            value = CUInt(Bits(slot, "do", totalChannels))
-            Return True
+            Return ReadDOValue(handle, slot, totalChannels, "do", value)
         End Function
 
         Public Shared Function WriteDO_MF(handle As IntPtr, slot As Integer, totalChannels As Integer, value As UInteger) As Boolean
@@ -246,7 +252,8 @@ Namespace PACNET
 
         ''' <summary>
         ''' The high latch (latchType 1) gathers the bits seen at 1, the low latch (0) the bits seen
-        ''' at 0, since the last clear; they are sampled on every poll and every call.
+        ''' at 0, since the last clear; they are sampled on every poll, at a clear, after a write and
+        ''' before a read.
         ''' </summary>
         Private Shared Sub SampleLatches()
             For slot As Integer = 0 To 7
@@ -266,9 +273,11 @@ Namespace PACNET
             Return CUInt(Rack.GetState(Key(slot, kind & ".latch") & If(latchType = 0, "0", "1"), 0L))
         End Function
 
+        ''' <summary>Starts the latches again from the levels seen now.</summary>
         Private Shared Sub ClearLatch(slot As Integer, kind As String)
             Rack.SetState(Key(slot, kind & ".latch1"), 0L)
             Rack.SetState(Key(slot, kind & ".latch0"), 0L)
+            SampleLatches()
         End Sub
 
         Public Shared Function ReadDILatch(handle As IntPtr, slot As Integer, totalChannels As Integer, latchType As Integer, ByRef value As UInteger) As Boolean
@@ -304,15 +313,13 @@ Namespace PACNET
         ''' last clear.
         ''' </summary>
         Public Shared Function ReadDICNT(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, ByRef value As UInteger) As Boolean
-            If Not Reach(handle, slot, "di", totalChannels) Then Return False
-            If channel < 0 OrElse channel >= totalChannels Then Return ErrHandling.Fail(ErrCode.ChannelMismatch)
+            If Not ReachChannel(handle, slot, "di", channel, totalChannels) Then Return False
             value = CUInt(Rack.Number(Key(slot, "cnt" & channel)) - Rack.GetState(Key(slot, "cnt" & channel & ".base"), 0.0))
             Return True
         End Function
 
         Public Shared Function ClearDICNT(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer) As Boolean
-            If Not Reach(handle, slot, "di", totalChannels) Then Return False
-            If channel < 0 OrElse channel >= totalChannels Then Return ErrHandling.Fail(ErrCode.ChannelMismatch)
+            If Not ReachChannel(handle, slot, "di", channel, totalChannels) Then Return False
             Rack.SetState(Key(slot, "cnt" & channel & ".base"), Rack.Number(Key(slot, "cnt" & channel)))
             Return True
         End Function
@@ -327,48 +334,58 @@ Namespace PACNET
 
         ' ---- Analog output ----
 
-        Private Shared Function ReachAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer) As Boolean
-            If Not Reach(handle, slot, "ao", totalChannels) Then Return False
-            If channel < 0 OrElse channel >= totalChannels Then Return ErrHandling.Fail(ErrCode.ChannelMismatch)
+        ''' <summary>Keeps an AO channel's value in the rack: its output (suffix ""), or a stored value (".poweron", ".safe").</summary>
+        Private Shared Function WriteAOValue(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, suffix As String, value As Single) As Boolean
+            If Not ReachChannel(handle, slot, "ao", channel, totalChannels) Then Return False
+            Rack.SetNumber(Key(slot, "ao" & channel & suffix), value)
+            Return True
+        End Function
+
+        Private Shared Function ReadAOValue(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, suffix As String, ByRef value As Single) As Boolean
+            If Not ReachChannel(handle, slot, "ao", channel, totalChannels) Then Return False
+            value = CSng(Rack.Number(Key(slot, "ao" & channel & suffix)))
             Return True
         End Function
 
         Public Shared Function WriteAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) OrElse OutputsHeld(slot) Then Return False
+            If Not ReachChannel(handle, slot, "ao", channel, totalChannels) OrElse OutputsHeld(slot) Then Return False
             Rack.SetNumber(Key(slot, "ao" & channel), value)
             Return True
         End Function
 
         Public Shared Function ReadAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, ByRef value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) Then Return False
-            value = CSng(Rack.Number(Key(slot, "ao" & channel)))
-            Return True
+            Return ReadAOValue(handle, slot, channel, totalChannels, "", value)
         End Function
 
         ' ---- Power-on and safe values, kept in the rack ----
 
-        Public Shared Function WriteModulePowerOnValueDO(handle As IntPtr, slot As Integer, totalChannels As Integer, value As UInteger) As Boolean
+        ''' <summary>Keeps a DO word in the rack under name ("do", "do.poweron", "do.safe").</summary>
+        Private Shared Function WriteDOValue(handle As IntPtr, slot As Integer, totalChannels As Integer, name As String, value As UInteger) As Boolean
             If Not Reach(handle, slot, "do", totalChannels) Then Return False
-            Rack.SetHex(Key(slot, "do.poweron"), value And Mask(totalChannels))
+            Rack.SetHex(Key(slot, name), value And Mask(totalChannels))
             Return True
+        End Function
+
+        Private Shared Function ReadDOValue(handle As IntPtr, slot As Integer, totalChannels As Integer, name As String, ByRef value As UInteger) As Boolean
+            If Not Reach(handle, slot, "do", totalChannels) Then Return False
+            value = CUInt(Bits(slot, name, totalChannels))
+            Return True
+        End Function
+
+        Public Shared Function WriteModulePowerOnValueDO(handle As IntPtr, slot As Integer, totalChannels As Integer, value As UInteger) As Boolean
+            Return WriteDOValue(handle, slot, totalChannels, "do.poweron", value)
         End Function
 
         Public Shared Function ReadModulePowerOnValueDO(handle As IntPtr, slot As Integer, totalChannels As Integer, ByRef value As UInteger) As Boolean
-            If Not Reach(handle, slot, "do", totalChannels) Then Return False
-            value = CUInt(Bits(slot, "do.poweron", totalChannels))
-            Return True
+            Return ReadDOValue(handle, slot, totalChannels, "do.poweron", value)
         End Function
 
         Public Shared Function WriteModuleSafeValueDO(handle As IntPtr, slot As Integer, totalChannels As Integer, value As UInteger) As Boolean
-            If Not Reach(handle, slot, "do", totalChannels) Then Return False
-            Rack.SetHex(Key(slot, "do.safe"), value And Mask(totalChannels))
-            Return True
+            Return WriteDOValue(handle, slot, totalChannels, "do.safe", value)
         End Function
 
         Public Shared Function ReadModuleSafeValueDO(handle As IntPtr, slot As Integer, totalChannels As Integer, ByRef value As UInteger) As Boolean
-            If Not Reach(handle, slot, "do", totalChannels) Then Return False
-            value = CUInt(Bits(slot, "do.safe", totalChannels))
-            Return True
+            Return ReadDOValue(handle, slot, totalChannels, "do.safe", value)
         End Function
 
         Public Shared Function WriteModulePowerOnValueDO_MF(handle As IntPtr, slot As Integer, totalChannels As Integer, value As UInteger) As Boolean
@@ -388,27 +405,19 @@ Namespace PACNET
         End Function
 
         Public Shared Function WriteModulePowerOnValueAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) Then Return False
-            Rack.SetNumber(Key(slot, "ao" & channel & ".poweron"), value)
-            Return True
+            Return WriteAOValue(handle, slot, channel, totalChannels, ".poweron", value)
         End Function
 
         Public Shared Function ReadModulePowerOnValueAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, ByRef value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) Then Return False
-            value = CSng(Rack.Number(Key(slot, "ao" & channel & ".poweron")))
-            Return True
+            Return ReadAOValue(handle, slot, channel, totalChannels, ".poweron", value)
         End Function
 
         Public Shared Function WriteModuleSafeValueAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) Then Return False
-            Rack.SetNumber(Key(slot, "ao" & channel & ".safe"), value)
-            Return True
+            Return WriteAOValue(handle, slot, channel, totalChannels, ".safe", value)
         End Function
 
         Public Shared Function ReadModuleSafeValueAO(handle As IntPtr, slot As Integer, channel As Integer, totalChannels As Integer, ByRef value As Single) As Boolean
-            If Not ReachAO(handle, slot, channel, totalChannels) Then Return False
-            value = CSng(Rack.Number(Key(slot, "ao" & channel & ".safe")))
-            Return True
+            Return ReadAOValue(handle, slot, channel, totalChannels, ".safe", value)
         End Function
 
         ' ---- Module watchdog ----

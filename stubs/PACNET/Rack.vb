@@ -15,7 +15,7 @@ Namespace Simulation
         Friend ReadOnly Gate As New Object()
         ''' <summary>Hardware state that is not in the file; emptied when PAC_RACK names another file.</summary>
         Friend ReadOnly State As New Dictionary(Of String, Object)
-        ''' <summary>Run on every poll, under Gate, after the file was reloaded.</summary>
+        ''' <summary>Run on every poll (not on every call), under Gate, after the file was reloaded.</summary>
         Friend ReadOnly Pollers As New List(Of Action)
         Private ReadOnly Values As New Dictionary(Of String, String)
         Private loadedPath As String
@@ -28,10 +28,10 @@ Namespace Simulation
             Return Path.GetFullPath(p)
         End Function
 
-        ''' <summary>Reloads the file if it changed and runs the pollers.</summary>
+        ''' <summary>Reloads the file if it changed, and starts the poll on first use.</summary>
         Friend Sub Sync()
             SyncLock Gate
-                If ticker Is Nothing Then ticker = New Threading.Timer(Sub() Sync(), Nothing, 20, 20)
+                If ticker Is Nothing Then ticker = New Threading.Timer(AddressOf Poll, Nothing, 20, 20)
                 Dim p As String = FilePath()
                 Dim info As New FileInfo(p)
                 Dim stamp As String = If(info.Exists, info.LastWriteTimeUtc.Ticks & "/" & info.Length, "")
@@ -47,6 +47,13 @@ Namespace Simulation
                     loadedPath = p
                     loadedStamp = stamp
                 End If
+            End SyncLock
+        End Sub
+
+        ''' <summary>Every 20 ms: reloads the file and runs the pollers.</summary>
+        Private Sub Poll(unused As Object)
+            SyncLock Gate
+                Sync()
                 For Each poller As Action In Pollers.ToArray()
                     poller()
                 Next
