@@ -46,6 +46,14 @@ Public Module Helpers
         CType(Ctl(form, name), Button).PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Clicks a control as a person does: a check box then raises CheckStateChanged under Mono,
+    ''' and a label its Click.
+    ''' </summary>
+    Public Sub ClickAsPerson(target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
+
     Public Sub Pick(form As Control, name As String, index As Integer)
         CType(Ctl(form, name), ComboBox).SelectedIndex = index
     End Sub

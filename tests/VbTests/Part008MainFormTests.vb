@@ -27,7 +27,7 @@ Public Class Part008MainFormTests
     Public Sub StartSwitchesTheOutputOnThenOff()
         Using f = Shown("slot0.module=87055", "slot0.di_channels=8", "slot0.do_channels=8")
             Dim start As Label = f.Controls.OfType(Of Label)().Single(Function(l) l.Text = "Start")
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(start, {EventArgs.Empty})
+            ClickAsPerson(start)
             Pause(500)
             Assert.Equal("0x1", RackValue("slot0.do"))
             Pause(1000)

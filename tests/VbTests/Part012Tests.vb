@@ -11,11 +11,6 @@ Public Class Part012Tests
         Return f
     End Function
 
-    ''' <summary>Clicks the check box as a person does (Mono raises CheckStateChanged for a click).</summary>
-    Private Sub Tick(f As Form, name As String)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ctl(f, name), {EventArgs.Empty})
-    End Sub
-
     Private Function Channel(f As Form, ch As Integer) As String()
         Return {Ctl(f, "txtHz" & ch).Text, Ctl(f, "txtDuty" & ch).Text, Ctl(f, "txtCnt" & ch).Text, CType(Ctl(f, "cboMode" & ch), ComboBox).SelectedIndex.ToString()}
     End Function
@@ -49,11 +44,11 @@ Public Class Part012Tests
     <Fact>
     Public Sub EnableBoxesSetTheRunningMask()
         Using f = Shown()
-            Tick(f, "ckEnPWM1")
+            ClickAsPerson(Ctl(f, "ckEnPWM1"))
             Assert.Equal("0x2", RackValue("slot7.pwm.running"))
-            Tick(f, "ckEnPWM3")
+            ClickAsPerson(Ctl(f, "ckEnPWM3"))
             Assert.Equal("0xA", RackValue("slot7.pwm.running"))
-            Tick(f, "ckEnPWM1")
+            ClickAsPerson(Ctl(f, "ckEnPWM1"))
             Assert.Equal("0x8", RackValue("slot7.pwm.running"))
         End Using
     End Sub
