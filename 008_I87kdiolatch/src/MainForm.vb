@@ -37,6 +37,11 @@ Public Class MainForm
 
 
 	Private Sub Init()
+		' Location N is DO bit N.
+		For i As Integer = 0 To 15
+			_Locations(i) = i
+		Next
+
 		' A negative return is an error number and is logged below; otherwise it is the handle
 		' every later call uses.
 		_DioSS = PACDIO.RegisterDeviceEx("DIO0", "87k_DIO", "", _

@@ -11,7 +11,6 @@ Namespace pac_i8050WNet
     ''' nothing.
     ''' </summary>
     Public Class pac8050W
-        Private Const FirmwareVersion As UShort = 1
         Private Const LibVersion As UShort = &H100
         Private Const NetVersion As String = "1.0.0 (stand-in)"
 
@@ -26,7 +25,7 @@ Namespace pac_i8050WNet
         End Function
 
         Public Shared Function GetFirmwareVersion(slot As Byte) As UShort
-            Return If(Present(slot), FirmwareVersion, 0US)
+            Return Word(slot, "firmware")
         End Function
 
         Public Shared Function GetLibVersion() As UShort

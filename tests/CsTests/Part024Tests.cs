@@ -1,4 +1,5 @@
 using System;
+using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
 using Xunit;
@@ -99,8 +100,22 @@ namespace CsTests
                 });
         }
 
+        /// <summary>Runs Program.Main on a thread, posts Init then Exit to its form, and records whether Main returned.</summary>
+        static void InitThenExit()
+        {
+            var main = new System.Threading.Thread(() => typeof(pac_i8093W_Dotnet.Form1).Assembly.GetType("pac_i8093W_Dotnet.Program")
+                .GetMethod("Main", BindingFlags.NonPublic | BindingFlags.Static).Invoke(null, null)) { IsBackground = true };
+            main.Start();
+            Form form = null;
+            for (int i = 0; i < 100 && form == null; i++) { System.Threading.Thread.Sleep(100); form = Application.OpenForms.OfType<pac_i8093W_Dotnet.Form1>().FirstOrDefault(); }
+            form.BeginInvoke((Action)(() => Click(form, "btnInit")));
+            for (int i = 0; i < 100 && (string)form.Invoke((Func<string>)(() => Text(form, "txtCH00"))) != "500"; i++) System.Threading.Thread.Sleep(100);
+            form.BeginInvoke((Action)(() => Click(form, "btnExit")));
+            AppDomain.CurrentDomain.SetData("returned", main.Join(5000));
+        }
+
         [Fact]
-        public void ExitEndsTheProgramAndInitOnAnEmptySlotSaysSo()
+        public void ExitEndsTheProgramWhileTheMonitorRunsAndInitOnAnEmptySlotSaysSo()
         {
             UseRack(Card);
             using (var f = new pac_i8093W_Dotnet.Form1())
@@ -108,8 +123,13 @@ namespace CsTests
                 f.Show();
                 ((ComboBox)Ctl(f, "cboSlotIndex")).SelectedIndex = 5;
                 Assert.Equal("No 8093W found at slot 5", BoxOf(f, "btnInit"));
-                ClickExit(f, "btnExit");
+                f.Close();
             }
+            // The program as it starts: its own domain (so its thread owns that domain's windows), Init
+            // starts the monitor, then Exit.
+            AppDomain domain = AppDomain.CreateDomain("024", null, AppDomain.CurrentDomain.SetupInformation);
+            domain.DoCallBack(InitThenExit);
+            Assert.True((bool)domain.GetData("returned"), "Main did not return after Init then Exit");
         }
     }
 }

@@ -24,13 +24,15 @@ Public Class Part008MainFormTests
     End Sub
 
     <Fact>
-    Public Sub StartSwitchesTheOutputOnThenOff()
+    Public Sub StartSwitchesTheFirstOutputThenTheSecondThenBothOff()
         Using f = Shown("slot0.module=87055", "slot0.di_channels=8", "slot0.do_channels=8")
             Dim start As Label = f.Controls.OfType(Of Label)().Single(Function(l) l.Text = "Start")
             ClickAsPerson(start)
             Pause(500)
             Assert.Equal("0x1", RackValue("slot0.do"))
             Pause(1000)
+            Assert.Equal("0x2", RackValue("slot0.do"))
+            Pause(2000)
             Assert.Equal("0x0", RackValue("slot0.do"))
         End Using
     End Sub

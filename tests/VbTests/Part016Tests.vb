@@ -3,7 +3,7 @@ Imports pac_i8050WDemo
 
 Public Class Part016Tests
     Private Function Shown() As Form1
-        UseRack("slot0.module=8050W", "slot0.di=0x0001", "slot2.module=8050W")
+        UseRack("slot0.module=8050W", "slot0.firmware=12", "slot0.di=0x0001", "slot2.module=8050W")
         Dim f As New Form1()
         f.Show()
         Return f
@@ -22,7 +22,7 @@ Public Class Part016Tests
     Public Sub BasicInformationShowsTheVersions()
         Using f = Shown()
             Click(f, "btnBasicInfor")
-            Assert.Equal("Firmware(lattice) version: 1" & vbLf & "Library version: 100" & vbLf & "Net version:1.0.0 (stand-in)", Ctl(f, "lblShowInfor").Text)
+            Assert.Equal("Firmware(lattice) version: 12" & vbLf & "Library version: 100" & vbLf & "Net version:1.0.0 (stand-in)", Ctl(f, "lblShowInfor").Text)
         End Using
     End Sub
 
