@@ -18,6 +18,10 @@ Public Class Form1
 	Dim RisingEdgeCnt(7) As UInt32
 	Dim FallingEdgeCnt(7) As UInt32
 	Dim SecondCnt As UInt32 = 0
+	''' <summary>
+	''' Held here while the ISR is installed, so the collector keeps the delegate native code calls.
+	''' </summary>
+	Dim myCallback As PAC_CALLBACK_FUNC
 
     Declare Sub PAC_OUTP Lib "WinpacSDK.dll" Alias "_pac_outp" (ByVal addr As Integer, ByVal val As Byte)
 
@@ -76,7 +80,7 @@ Public Class Form1
 				Next
 			End If
 
-            Dim myCallback As New PAC_CALLBACK_FUNC(AddressOf Interrupt_Fun)
+            myCallback = New PAC_CALLBACK_FUNC(AddressOf Interrupt_Fun)
 
             pac8048W.InstallISR(iSlot, myCallback , check  )
 
@@ -111,22 +115,25 @@ Public Class Form1
     ''' </summary>
     Private Function Interrupt_Fun() As Integer
 
-        For i As Integer = 0 To ChannelMax - 1
+        ' The lock keeps Clear Counter from running between the reads and the increments.
+        SyncLock RisingEdgeCnt
+            For i As Integer = 0 To ChannelMax - 1
 
-            if (pac8048W.Read_RisingReg(iSlot, i) <> 0) Then  ' Check Rising event
-                RisingEdgeCnt(i) += 1
-                TotalCnt += 1
-            End If
+                if (pac8048W.Read_RisingReg(iSlot, i) <> 0) Then  ' Check Rising event
+                    RisingEdgeCnt(i) += 1
+                    TotalCnt += 1
+                End If
 
-            if (pac8048W.Read_FallingReg(iSlot, i) <> 0) Then  ' Check Falling event
-                FallingEdgeCnt(i) += 1
-                TotalCnt += 1
-            End If
+                if (pac8048W.Read_FallingReg(iSlot, i) <> 0) Then  ' Check Falling event
+                    FallingEdgeCnt(i) += 1
+                    TotalCnt += 1
+                End If
 
-            ' Unfreezes every channel each time, whether or not it had an edge.
-            pac8048W.UnFreezeINT(iSlot, i)
+                ' Unfreezes every channel each time, whether or not it had an edge.
+                pac8048W.UnFreezeINT(iSlot, i)
 
-        Next
+            Next
+        End SyncLock
 
         Return (0)
 
@@ -165,12 +172,14 @@ Public Class Form1
 		Dim i As integer
 
 		SecondCnt = 0
-		For i = 0 To ChannelMax-1
-			RisingEdgeCnt(i) = 0
-			FallingEdgeCnt(i) = 0
-		Next
+		SyncLock RisingEdgeCnt
+			For i = 0 To ChannelMax-1
+				RisingEdgeCnt(i) = 0
+				FallingEdgeCnt(i) = 0
+			Next
 
-		TotalCnt = 0
+			TotalCnt = 0
+		End SyncLock
     End Sub
 
 	Private Sub btnStop_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStop.Click

@@ -13,13 +13,12 @@ Public Class Form1
         Dim DOChannel As Int32
         Dim status As Boolean
 
-        hUart = UART.Open("")
-
         ' Slot and channel text are converted implicitly to Int32, so an empty or non-numeric
-        ' entry throws here.
+        ' entry throws here, before the port is opened.
         Stack = cmbSlot.Text
         DIChannel = txtDIChannel.Text
         DOChannel = txtDOChannel.Text
+        hUart = UART.Open("")
         status = PAC_IO.ReadDIO(hUart, Stack, DIChannel, DOChannel, DIValue, DOValue)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
@@ -86,10 +85,10 @@ Public Class Form1
         Dim status As Boolean
         Stack = cmbSlot.Text
         DOChannel = txtDOChannel.Text
-        hUart = UART.Open("")
         ' Parses the text as hex, with no prefix needed: "1A" gives 26. Non-hex text or more than
-        ' eight hex digits throws before the write.
+        ' eight hex digits throws before the port is opened.
         WriteValue = Convert.ToUInt32(txtDOWriteValue.Text, 16)
+        hUart = UART.Open("")
 
         status = PAC_IO.WriteDO(hUart, Stack, DOChannel, WriteValue)
         If Not status Then

@@ -9,6 +9,7 @@ Public Class MainForm
 
 	Dim f as New PACControls.FPoint(33, 450, 270, 600)
 	Dim RunButton As PACControls.ActiveButton
+	Dim _Sequence As Threading.Thread
 
 	Private Sub MainForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 		Dim RunButtonLocation As New PACControls.FPoint(400, 100, 300, 600)
@@ -66,6 +67,9 @@ Public Class MainForm
 
 	Private Sub Terminate()
 
+		' A running sequence ends first, so its last output is switched off on a live device.
+		If _Sequence IsNot Nothing Then _Sequence.Join()
+
 		' Device is unregistered
 		PACDIO.UnRegisterDevice(_DioSS)
 
@@ -97,9 +101,9 @@ Public Class MainForm
 	Private Sub RunButtonClick(ByVal sender As Object, ByVal e As EventArgs)
 		' Keeps the sleeps off the UI thread; as a background thread it does not keep the process
 		' alive after the window closes.
-		Dim t As New Threading.Thread(AddressOf I87k_DIO)
-		t.IsBackground = True
-		t.Start()
+		_Sequence = New Threading.Thread(AddressOf I87k_DIO)
+		_Sequence.IsBackground = True
+		_Sequence.Start()
 
 	End Sub
 

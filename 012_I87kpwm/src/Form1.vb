@@ -4,7 +4,8 @@ Public Class Form1
 
   Private hPort As IntPtr
   ''' <summary>
-  ''' One entry per channel, 0 or 1, holding the start state last requested from this form.
+  ''' One entry per channel, 0 or 1, holding the start state last requested from this form or read
+  ''' from the module.
   ''' </summary>
   Private Shared pwmStartBit(7) As Byte
   Private Shared Byactivated As Boolean = False
@@ -53,29 +54,36 @@ Public Class Form1
                                   cboMode4, cboMode5, cboMode6, cboMode7}
     'Step 1:Set PWM Frequency
     hPort = UART.Open("")
-    ' Convert.ToUInt32 throws on empty or non-numeric text.
-    success = PWM.SetPWMFrequency(hPort, slotIndex, Index, Convert.ToUInt32(txtHzs(Index).Text))
-    ' Only the frequency result is checked. If it fails, duty, count and mode are not sent.
-    If (success = False) Then
-      Dim errorCode As UInteger
-      Dim lastError As ErrCode
-      errorCode = ErrHandling.GetLastError
-      lastError = errorCode
-      MessageBox.Show(lastError.ToString + vbLf + "Error Code: 0x" + errorCode.ToString("X"))
-    Else
-      'Step 2:Set PWM Duty Cycle
-      success = PWM.SetPWMDuty(hPort, slotIndex, Index, Convert.ToSingle(txtDuty(Index).Text))
+    Try
+      ' Convert.ToUInt32 throws on empty or non-numeric text; Finally still closes the port.
+      success = PWM.SetPWMFrequency(hPort, slotIndex, Index, Convert.ToUInt32(txtHzs(Index).Text))
+      ' A failed step shows the error and sends none of the steps after it.
+      If (success = False) Then
+        Dim errorCode As UInteger
+        Dim lastError As ErrCode
+        errorCode = ErrHandling.GetLastError
+        lastError = errorCode
+        MessageBox.Show(lastError.ToString + vbLf + "Error Code: 0x" + errorCode.ToString("X"))
+      Else
+        'Step 2:Set PWM Duty Cycle
+        success = PWM.SetPWMDuty(hPort, slotIndex, Index, Convert.ToSingle(txtDuty(Index).Text))
 
-      'Step 3:Set PWM Pulse Count
-      success = PWM.SetPWMPulseCount(hPort, slotIndex, Index, Convert.ToInt32(TXTCnts(Index).Text))
+        'Step 3:Set PWM Pulse Count
+        If success Then success = PWM.SetPWMPulseCount(hPort, slotIndex, Index, Convert.ToInt32(TXTCnts(Index).Text))
 
-      'Step 4:Set PWM Mode
-      success = PWM.SetPWMMode(hPort, slotIndex, Index, CShort(cboModes(Index).SelectedIndex))
+        'Step 4:Set PWM Mode
+        If success Then success = PWM.SetPWMMode(hPort, slotIndex, Index, CShort(cboModes(Index).SelectedIndex))
+        If (success = False) Then
+          Dim errorCode As UInteger = ErrHandling.GetLastError
+          MessageBox.Show(CType(errorCode, ErrCode).ToString + vbLf + "Error Code: 0x" + errorCode.ToString("X"))
+        End If
 
-      ' The read-back uses the port opened above, so it must run before UART.Close.
-      GetPWMConfig(Index)
-    End If
-    UART.Close(hPort)
+        ' The read-back uses the port opened above, so it must run before UART.Close.
+        GetPWMConfig(Index)
+      End If
+    Finally
+      UART.Close(hPort)
+    End Try
   End Sub
   'Read all of the PWM parameters into the labels
   Private Sub GetPWMConfig(ByVal chIndex As Short)
@@ -106,19 +114,19 @@ Public Class Form1
     'Step 2:Get the PWM Duty Cycle and read into the label
     Dim Duty As Single = 0
     success = PWM.GetPWMDuty(hPort, slotIndex, chIndex, Duty)
-    ' For example, 50 shows as "50.0" and 7.5 as "07.5".
-    txtDuty(chIndex).Text = String.Format("{0:00.0}", Duty)
+    ' For example, 50 shows as "50.0" and 7.5 as "07.5". A failed read keeps the box as it is.
+    If success Then txtDuty(chIndex).Text = String.Format("{0:00.0}", Duty)
 
     'Step 3:Get the PWM Pulse Count and read into the label
     Dim pulseCount As Integer = 0
     success = PWM.GetPWMPulseCount(hPort, slotIndex, chIndex, pulseCount)
-    TXTCnts(chIndex).Text = pulseCount.ToString
+    If success Then TXTCnts(chIndex).Text = pulseCount.ToString
 
     'Step 4:Get PWM Mode
     Dim mode As Integer = 0
     success = PWM.GetPWMMode(hPort, slotIndex, chIndex, mode)
     ' Mode 0 selects "Burst Count" and 1 selects "Continuos", the same mapping used by SetPWMMode.
-    cboModes(chIndex).SelectedIndex = mode
+    If success Then cboModes(chIndex).SelectedIndex = mode
 
   End Sub
   'Set PWM Enable
@@ -187,6 +195,8 @@ Public Class Form1
     Else
       Dim i As Integer = 0
       While i < 8
+        ' The mask sent by EnablePWM starts from the channels the module runs.
+        pwmStartBit(i) = PWMStartStatus(i)
         If PWMStartStatus(i) = 1 Then
           lbPWMs(i).Text = "ON"
           lbPWMs(i).BackColor = Color.Red

@@ -16,6 +16,8 @@ namespace pac_i8048W_Dotnet
         private UInt32[] RisingEdgeCnt = new UInt32[ChannelMax];
         private UInt32[] FallingEdgeCnt = new UInt32[ChannelMax];
         private UInt32 SecondCnt;
+        // Held here while the ISR is installed, so the collector keeps the delegate native code calls.
+        private pac8048W.PAC_CALLBACK_FUNC ISR_Fun;
        
 
         public Form1()
@@ -80,7 +82,7 @@ namespace pac_i8048W_Dotnet
 
                 // The ISR calls back into this form, so it updates the same counters the timer
                 // displays.
-                pac8048W.PAC_CALLBACK_FUNC ISR_Fun = new pac8048W.PAC_CALLBACK_FUNC(Interrupt_Fun);
+                ISR_Fun = new pac8048W.PAC_CALLBACK_FUNC(Interrupt_Fun);
 
                 pac8048W.InstallISR(iSlot, ISR_Fun, intLowPriority);
 
@@ -107,26 +109,30 @@ namespace pac_i8048W_Dotnet
         private int Interrupt_Fun()
         {
 
-            // A channel with both registers set adds to both its counters, and TotalCnt sums every
-            // increment across all channels.
-            for (int i = 0; i < ChannelMax; i++)
+            // The lock keeps Clear Counter from running between the reads and the increments.
+            lock (RisingEdgeCnt)
             {
-                if (pac8048W.Read_RisingReg(iSlot, i) != 0)
+                // A channel with both registers set adds to both its counters, and TotalCnt sums
+                // every increment across all channels.
+                for (int i = 0; i < ChannelMax; i++)
                 {
-                    RisingEdgeCnt[i]++;
-                    TotalCnt++;
+                    if (pac8048W.Read_RisingReg(iSlot, i) != 0)
+                    {
+                        RisingEdgeCnt[i]++;
+                        TotalCnt++;
+                    }
+
+                    if (pac8048W.Read_FallingReg(iSlot, i) != 0)
+                    {
+                        FallingEdgeCnt[i]++;
+                        TotalCnt++;
+                    }
+
+                    // Each channel is unfrozen only after its registers have been read, so its edge
+                    // flags are consumed before it can interrupt again.
+                    pac8048W.UnFreezeINT(iSlot, i);
+
                 }
-
-                if (pac8048W.Read_FallingReg(iSlot, i) != 0)
-                {
-                    FallingEdgeCnt[i]++;
-                    TotalCnt++;
-                }
-
-                // Each channel is unfrozen only after its registers have been read, so its edge
-                // flags are consumed before it can interrupt again.
-                pac8048W.UnFreezeINT(iSlot, i);
-
             }
 
             return 0;
@@ -166,12 +172,15 @@ namespace pac_i8048W_Dotnet
         private void btnClearCnt_Click(object sender, System.EventArgs e)
         {
             SecondCnt = 0;
-            for (int i = 0; i < ChannelMax; i++)
+            lock (RisingEdgeCnt)
             {
-                RisingEdgeCnt[i] = 0;
-                FallingEdgeCnt[i] = 0;
+                for (int i = 0; i < ChannelMax; i++)
+                {
+                    RisingEdgeCnt[i] = 0;
+                    FallingEdgeCnt[i] = 0;
+                }
+                TotalCnt = 0;
             }
-            TotalCnt = 0;
         }
 
         //Stop

@@ -200,6 +200,9 @@ Public Partial Class Form1
 		'Prepare CMD to read
 		sCMD = "$00M"
 		
+		'Get Textbox value
+		GetTxtValue()
+		
 		'Connect to the device
 		Dim hConn As IntPtr = PACNET.UART.Open("")
 		
@@ -227,9 +230,6 @@ Public Partial Class Form1
 				MessageBox.Show("The following modules do not support Read_AO_Power_On function" & vbLf & vbCr & "I-87016(W)" & vbLf & vbCr & vbLf & vbCr & vbLf & vbCr & "Your module is I-" & PACNET.MISC.WideString(byRCV).Substring(3, 5))
 			End If
 			
-			'Get Textbox value
-			GetTxtValue()
-
 			'If true, ready to read module power on value AO
 			Dim fValue As Single = 0.0F
 			bRtn = PACNET.PAC_IO.ReadModulePowerOnValueAO(hConn, iSlot, iCurrentCh, iTotalCh, fValue)

@@ -115,6 +115,8 @@ Public Class CEDateTime
         Else
             m_offset += CInt(Fix(Math.Ceiling(tot_offset / CSng(seconds))))
         End If
+        ' Wrapped back into 0 to 999, so Now's millisecond stays in range.
+        m_offset = (m_offset + 1000) Mod 1000
 
     End Sub
 

@@ -29,10 +29,20 @@ Public Class Form1
                 ' Lets the Stop click run this handler nested; clearing the flag ends this loop.
                 Application.DoEvents()
             End While
+            ' Still "Stop" when Form1_FormClosing ended the loop: the close it held off is done now.
+            If Button1.Text = "Stop" Then Close()
         Else
             doInfiniteloop = False
             Threading.Thread.Sleep(2)
             Button1.Text = "Start"
+        End If
+    End Sub
+
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles MyBase.FormClosing
+        ' A close while Start runs ends the loop first; Button1_Click then closes the form.
+        If Button1.Text = "Stop" AndAlso doInfiniteloop Then
+            doInfiniteloop = False
+            e.Cancel = True
         End If
     End Sub
 End Class

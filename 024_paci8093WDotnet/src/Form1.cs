@@ -149,7 +149,7 @@ namespace pac_i8093W_Dotnet
 
         private void btnReset_Click_1(object sender, System.EventArgs e)
         {
-            for (int i = 0; i < 8; i++)
+            for (int i = 0; i < 3; i++)
             {
                 pac8093W.ResetEncoder(slotIndex, i);
             }
@@ -202,9 +202,13 @@ namespace pac_i8093W_Dotnet
             // Tag holds "0", "1" or "2", the channel index. The same index picks the matching
             // textbox.
             Int16 indx = Int16.Parse(((Button)sender).Tag.ToString());
-            // Convert.ToInt32 reads the text as a decimal number and throws on empty or
-            // non-numeric text, for example "12" sets the preset to twelve.
-            pac8093W.SetPreset(slotIndex, indx, System.Convert.ToInt32(txtPreset[indx].Text));
+            // The text is hex, as the label says: "12" sets the preset to 18 and "FFFFFFEC" to -20.
+            // Other text, or none, is refused with a message and nothing is sent.
+            int preset;
+            if (Int32.TryParse(txtPreset[indx].Text, System.Globalization.NumberStyles.HexNumber, null, out preset))
+                pac8093W.SetPreset(slotIndex, indx, preset);
+            else
+                System.Windows.Forms.MessageBox.Show("Preset Value (Hex) must be 1 to 8 hex digits");
         }
 
         private void SetLatchIndex(object sender, System.EventArgs e)

@@ -65,6 +65,8 @@ namespace CsTests
                 Pick(f, "cboChIndex", 0);
                 Assert.Equal("Output Data out of range", Output(f, 0, "10.5"));
                 Assert.Equal("Output Data out of range", Output(f, 3, "-1"));
+                Assert.Equal("Output Data out of range", Output(f, 1, ""));
+                Assert.Equal("Output Data out of range", Output(f, 2, "99999999999"));
                 Assert.Null(RackValue("slot1.ao0"));
             }
         }

@@ -68,10 +68,17 @@ namespace CsTests
                     Ctl(f, "txtPreset1").Text = "1000";
                     Click(f, "cmdPreset1");
                     Click(f, "btnReset");
-                    Ctl(f, "txtPreset0").Text = "-20";
+                    Ctl(f, "txtPreset0").Text = "FFFFFFEC";
                     Click(f, "cmdPreset0");
+                    Ctl(f, "txtPreset2").Text = "1A";
+                    Click(f, "cmdPreset2");
                 },
-                f => Assert.Equal(new[] { "-20", "0" }, new[] { Text(f, "txtCH00"), Text(f, "txtCH01") }));
+                f =>
+                {
+                    Assert.Equal(new[] { "-20", "0", "26" }, new[] { Text(f, "txtCH00"), Text(f, "txtCH01"), Text(f, "txtCH02") });
+                    Ctl(f, "txtPreset2").Text = "";
+                    Assert.Equal("Preset Value (Hex) must be 1 to 8 hex digits", BoxOf(f, "cmdPreset2"));
+                });
         }
 
         [Fact]

@@ -38,6 +38,11 @@ Public Module Helpers
         File.Replace(path & ".edit", path, Nothing)
     End Sub
 
+    ''' <summary>How many UART handles the stand-in holds open; a handler that leaks one leaves it higher.</summary>
+    Public Function OpenUarts() As Integer
+        Return CType(GetType(PACNET.UART).GetField("OpenHandles", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), HashSet(Of Long)).Count
+    End Function
+
     Public Function Ctl(form As Control, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function

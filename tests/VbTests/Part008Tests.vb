@@ -28,6 +28,21 @@ Public Class Part008Tests
     End Sub
 
     <Fact>
+    Public Sub TextThatIsNoNumberThrowsBeforeThePortOpens()
+        UseRack("slot0.module=87055", "slot0.di_channels=8", "slot0.do_channels=8")
+        Using f As New Form1()
+            f.Show()
+            Pick(f, "cmbSlot", 0)
+            Dim open As Integer = OpenUarts()
+            Ctl(f, "txtDIChannel").Text = ""
+            Assert.Throws(Of InvalidCastException)(Sub() Click(f, "btnReadDIOValue"))
+            Ctl(f, "txtDOWriteValue").Text = "XYZ"
+            Assert.Throws(Of FormatException)(Sub() Click(f, "btnWriteDo"))
+            Assert.Equal(open, OpenUarts())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadOnADIOnlyModuleShowsTheErrorBox()
         UseRack("slot0.module=87051", "slot0.di_channels=8")
         Using f As New Form1()

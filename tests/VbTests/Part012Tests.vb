@@ -26,7 +26,7 @@ Public Class Part012Tests
             Assert.Equal({"2000", "07.5", "300", "1"}, Channel(f, 2))
             ' A duty out of range is refused; the box then shows the duty the module kept.
             Ctl(f, "txtDuty2").Text = "150"
-            Click(f, "btnPWM2")
+            Assert.Equal("ValueOutOfRange" & vbLf & "Error Code: 0x2006", BoxOf(f, "btnPWM2"))
             Assert.Equal({"2000", "07.5", "300", "1"}, Channel(f, 2))
         End Using
     End Sub
@@ -38,12 +38,19 @@ Public Class Part012Tests
             Assert.Equal("ValueOutOfRange" & vbLf & "Error Code: 0x2006", BoxOf(f, "btnPWM0"))
             Click(f, "btnSavePWM")
             Assert.Equal({"0", "0"}, {RackValue("slot7.pwm0.freq"), RackValue("slot7.pwm0.count")})
+            ' An empty box throws, and the port is closed all the same.
+            Dim open As Integer = OpenUarts()
+            Ctl(f, "txtHz0").Text = ""
+            Assert.Throws(Of FormatException)(Sub() Click(f, "btnPWM0"))
+            Assert.Equal(open, OpenUarts())
         End Using
     End Sub
 
     <Fact>
     Public Sub EnableBoxesSetTheRunningMask()
         Using f = Shown()
+            ' Every Form1 shares the start bits; reading the module sets them as it runs (none).
+            Click(f, "btnRead")
             ClickAsPerson(Ctl(f, "ckEnPWM1"))
             Assert.Equal("0x2", RackValue("slot7.pwm.running"))
             ClickAsPerson(Ctl(f, "ckEnPWM3"))
@@ -62,6 +69,9 @@ Public Class Part012Tests
             Assert.Equal({"ON", "OFF", "ON"}, {Ctl(f, "lbDI0").Text, Ctl(f, "lbDI1").Text, Ctl(f, "lbDI7").Text})
             Assert.True(CType(Ctl(f, "ckEnPWM2"), CheckBox).Checked)
             Assert.Equal("0x5", RackValue("slot7.pwm.running"))
+            ' Ticking another channel keeps the ones the module runs.
+            ClickAsPerson(Ctl(f, "ckEnPWM1"))
+            Assert.Equal("0x7", RackValue("slot7.pwm.running"))
         End Using
     End Sub
 

@@ -34,6 +34,11 @@ Public Class Part017Tests
             Assert.Equal("Read PowerOn ValueAO: 2.5", Ctl(f, "txtRead").Text)
             Click(f, "btnReadSafe")
             Assert.Equal("Read Safe ValueAO: -1", Ctl(f, "txtRead").Text)
+            ' An empty value box throws before the port is opened.
+            Dim open As Integer = OpenUarts()
+            Ctl(f, "txtValue").Text = ""
+            Assert.Throws(Of FormatException)(Sub() Click(f, "btnReadPower"))
+            Assert.Equal(open, OpenUarts())
         End Using
     End Sub
 

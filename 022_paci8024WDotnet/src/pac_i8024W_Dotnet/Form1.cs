@@ -94,70 +94,78 @@ namespace pac_i8024W_Dotnet
 			slot = (short)cboSlotIndex.SelectedIndex;
 			ch = (short)cboChIndex.SelectedIndex;
 
-			// No case matches when no output type is chosen, so nothing is written.
-			switch (cboRange.SelectedIndex)
+			// Text that is not a number of the chosen type, or is too long for it, is out of range too.
+			try
 			{
-				case 0:
-					// Convert.ToSingle throws on empty or non-numeric text, and nothing here
-					// catches it.
-					if ((Convert.ToSingle(txtAO.Text) > 10) ||
-						(Convert.ToSingle(txtAO.Text) < -10) )
-					{
-						sBar.Text = "Output Data out of range";
-						return;
-					}
-					else
-					{
-						pac8024WNet.pac8024W.VoltageOut(slot, ch, Convert.ToSingle(txtAO.Text));
-						sBar.Text = "";
-					}
+				// No case matches when no output type is chosen, so nothing is written.
+				switch (cboRange.SelectedIndex)
+				{
+					case 0:
+						// Convert.ToSingle throws on empty or non-numeric text; the catch below
+						// shows the range message.
+						if ((Convert.ToSingle(txtAO.Text) > 10) ||
+							(Convert.ToSingle(txtAO.Text) < -10) )
+						{
+							sBar.Text = "Output Data out of range";
+							return;
+						}
+						else
+						{
+							pac8024WNet.pac8024W.VoltageOut(slot, ch, Convert.ToSingle(txtAO.Text));
+							sBar.Text = "";
+						}
 						
-					break;
-				case 1:
-					if ((Convert.ToSingle(txtAO.Text) > 20) ||
-						(Convert.ToSingle(txtAO.Text) < 0) )
-					{
-						sBar.Text = "Output Data out of range";
-						return;
-					}
-					else
-					{
-						pac8024WNet.pac8024W.CurrentOut(slot, ch, Convert.ToSingle(txtAO.Text));	
-						sBar.Text = "";
-					}
-					break;
-				case 2:
-					// The value is checked as Int32 first, so out-of-range text shows the status
-					// message instead of making ToInt16 throw.
-					if ((Convert.ToInt32(txtAO.Text) > 32767) ||
-						(Convert.ToInt32(txtAO.Text) < -32768) )
-					{
-						sBar.Text = "Output Data out of range";
-						return;
-					}
-					else
-					{
-						pac8024WNet.pac8024W.VoltageOut_Hex(slot, ch, Convert.ToInt16(txtAO.Text));
-						sBar.Text = "";
-					}
-					break;
+						break;
+					case 1:
+						if ((Convert.ToSingle(txtAO.Text) > 20) ||
+							(Convert.ToSingle(txtAO.Text) < 0) )
+						{
+							sBar.Text = "Output Data out of range";
+							return;
+						}
+						else
+						{
+							pac8024WNet.pac8024W.CurrentOut(slot, ch, Convert.ToSingle(txtAO.Text));	
+							sBar.Text = "";
+						}
+						break;
+					case 2:
+						// The value is checked as Int32 first, so out-of-range text shows the status
+						// message instead of making ToInt16 throw.
+						if ((Convert.ToInt32(txtAO.Text) > 32767) ||
+							(Convert.ToInt32(txtAO.Text) < -32768) )
+						{
+							sBar.Text = "Output Data out of range";
+							return;
+						}
+						else
+						{
+							pac8024WNet.pac8024W.VoltageOut_Hex(slot, ch, Convert.ToInt16(txtAO.Text));
+							sBar.Text = "";
+						}
+						break;
 
-				case 3:
-					// 32767 is the largest value a short can hold, even though the listed range
-					// says 32768.
-					if ((Convert.ToInt32(txtAO.Text) > 32767) ||
-						(Convert.ToInt32(txtAO.Text) < 0) )
-					{
-						sBar.Text = "Output Data out of range";
-						return;
-					}
-					else
-					{
-						pac8024WNet.pac8024W.CurrentOut_Hex(slot, ch, Convert.ToInt16(txtAO.Text));		
-						sBar.Text = "";
-					}
-					break;
+					case 3:
+						// 32767 is the largest value a short can hold, even though the listed range
+						// says 32768.
+						if ((Convert.ToInt32(txtAO.Text) > 32767) ||
+							(Convert.ToInt32(txtAO.Text) < 0) )
+						{
+							sBar.Text = "Output Data out of range";
+							return;
+						}
+						else
+						{
+							pac8024WNet.pac8024W.CurrentOut_Hex(slot, ch, Convert.ToInt16(txtAO.Text));		
+							sBar.Text = "";
+						}
+						break;
 					
+				}
+			}
+			catch (Exception ex) when (ex is FormatException || ex is OverflowException)
+			{
+				sBar.Text = "Output Data out of range";
 			}
 
 		}
