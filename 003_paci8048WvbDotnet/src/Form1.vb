@@ -19,7 +19,7 @@ Public Class Form1
 	Dim FallingEdgeCnt(7) As UInt32
 	Dim SecondCnt As UInt32 = 0
 	''' <summary>
-	''' Held here while the ISR is installed, so the collector keeps the delegate native code calls.
+	''' A field, so the collector keeps the delegate that the installed ISR calls.
 	''' </summary>
 	Dim myCallback As PAC_CALLBACK_FUNC
 

@@ -16,7 +16,7 @@ namespace pac_i8048W_Dotnet
         private UInt32[] RisingEdgeCnt = new UInt32[ChannelMax];
         private UInt32[] FallingEdgeCnt = new UInt32[ChannelMax];
         private UInt32 SecondCnt;
-        // Held here while the ISR is installed, so the collector keeps the delegate native code calls.
+        // A field, so the collector keeps the delegate that the installed ISR calls.
         private pac8048W.PAC_CALLBACK_FUNC ISR_Fun;
        
 

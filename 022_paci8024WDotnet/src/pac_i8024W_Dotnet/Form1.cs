@@ -94,7 +94,7 @@ namespace pac_i8024W_Dotnet
 			slot = (short)cboSlotIndex.SelectedIndex;
 			ch = (short)cboChIndex.SelectedIndex;
 
-			// Text that is not a number of the chosen type, or is too long for it, is out of range too.
+			// Text that is no number of the chosen type, or too long for it, is out of range too.
 			try
 			{
 				// No case matches when no output type is chosen, so nothing is written.
@@ -130,8 +130,8 @@ namespace pac_i8024W_Dotnet
 						}
 						break;
 					case 2:
-						// The value is checked as Int32 first, so out-of-range text shows the status
-						// message instead of making ToInt16 throw.
+						// The value is checked as Int32 first, so out-of-range text shows the
+						// status message instead of making ToInt16 throw.
 						if ((Convert.ToInt32(txtAO.Text) > 32767) ||
 							(Convert.ToInt32(txtAO.Text) < -32768) )
 						{
