@@ -17,23 +17,29 @@ namespace _041RW_demo
             int type=0;
 
             hCom = PACNET.UART.Open("");
-            iSlot = Convert.ToInt32(cmbDOSlot.Text);
-            type = PACNET.Sys.GetModuleType(iSlot);
+            try
+            {
+                iSlot = Convert.ToInt32(cmbDOSlot.Text);
+                type = PACNET.Sys.GetModuleType(iSlot);
 
-            // Writes happen only for these module type codes. Any other type shows a message and
-            // skips the write, but the UART is still closed.
-            if (type == 224 || 
-                type == 192 ||
-                type == 128 ||
-                type == 129)
-            {
-                PACNET.PAC_IO.WriteDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), Convert.ToUInt32(txtbDOValue.Text, 16));
+                // Writes happen only for these module type codes. Any other type shows a message
+                // and skips the write, but the UART is still closed.
+                if (type == 224 || 
+                    type == 192 ||
+                    type == 128 ||
+                    type == 129)
+                {
+                    PACNET.PAC_IO.WriteDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), Convert.ToUInt32(txtbDOValue.Text, 16));
+                }
+                else
+                {
+                    System.Windows.Forms.MessageBox.Show("No module or module is wriong" + type.ToString());
+                }
             }
-            else
+            finally
             {
-                System.Windows.Forms.MessageBox.Show("No module or module is wriong" + type.ToString());
+                PACNET.UART.Close(hCom);
             }
-            PACNET.UART.Close(hCom);
 
         }
         private void Form1_Load(object sender, EventArgs e)
@@ -46,11 +52,18 @@ namespace _041RW_demo
             IntPtr hCom;
             hCom = PACNET.UART.Open("");
 
-            iSlot = Convert.ToInt32(cmbDOSlot.Text);
-            PACNET.PAC_IO.WriteDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), 0);
-            // The value box is reset to match what was written, so a later Write sends zero again.
-            txtbDOValue.Text = "0";
-            PACNET.UART.Close(hCom);
+            try
+            {
+                iSlot = Convert.ToInt32(cmbDOSlot.Text);
+                PACNET.PAC_IO.WriteDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), 0);
+                // The value box is reset to match what was written, so a later Write sends zero
+                // again.
+                txtbDOValue.Text = "0";
+            }
+            finally
+            {
+                PACNET.UART.Close(hCom);
+            }
 
         }
 
@@ -60,23 +73,35 @@ namespace _041RW_demo
             iSlot = Convert.ToInt32(cmbDOSlot.Text);
             IntPtr hCom;
             hCom = PACNET.UART.Open("");
-            PACNET.PAC_IO.ReadDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), ref dwValue);
+            try
+            {
+                PACNET.PAC_IO.ReadDO(hCom, iSlot, Convert.ToInt32(txtbDOChannels.Text), ref dwValue);
 
-            // The value is shown in lowercase hex without leading zeros, for example 0x0A shows as
-            // "a".
-            txtbReadDo.Text = dwValue.ToString("x"); 
-            PACNET.UART.Close(hCom);
+                // The value is shown in lowercase hex without leading zeros, for example 0x0A shows
+                // as "a".
+                txtbReadDo.Text = dwValue.ToString("x"); 
+            }
+            finally
+            {
+                PACNET.UART.Close(hCom);
+            }
         }
 
         private void button4_Click(object sender, EventArgs e)
         {
             IntPtr hCom;
             hCom = PACNET.UART.Open("");
-            iSlot = Convert.ToInt32(cmbDOSlot.Text);
-            // The power-on value always covers 32 channels, whatever the Total Channels box holds.
-            // The value box is parsed as hex, so "FF" sets bits 0 to 7.
-            PACNET.PAC_IO.WriteModulePowerOnValueDO(hCom, iSlot,32, Convert.ToUInt32(txtbDOValue.Text, 16));
-            PACNET.UART.Close(hCom);
+            try
+            {
+                iSlot = Convert.ToInt32(cmbDOSlot.Text);
+                // The power-on value always covers 32 channels, whatever the Total Channels box
+                // holds. The value box is parsed as hex, so "FF" sets bits 0 to 7.
+                PACNET.PAC_IO.WriteModulePowerOnValueDO(hCom, iSlot,32, Convert.ToUInt32(txtbDOValue.Text, 16));
+            }
+            finally
+            {
+                PACNET.UART.Close(hCom);
+            }
 
             DialogResult result;
             
@@ -89,8 +114,8 @@ namespace _041RW_demo
         private void button3_Click(object sender, EventArgs e)
         {
             IntPtr hCom;
-            hCom = PACNET.UART.Open("");
             iSlot = Convert.ToInt32(cmbDOSlot.Text);
+            hCom = PACNET.UART.Open("");
             PACNET.PAC_IO.RefreshModuleWDT(hCom, iSlot);
             PACNET.UART.Close(hCom);
 
@@ -104,20 +129,25 @@ namespace _041RW_demo
             IntPtr hCom;
 
             hCom = PACNET.UART.Open("");
-            iSlot = Convert.ToInt32(cmbDOSlot.Text);
+            try
+            {
+                iSlot = Convert.ToInt32(cmbDOSlot.Text);
 
-            // The safe value is stored before the watchdog configuration is written.
-            PACNET.PAC_IO.WriteModuleSafeValueDO(hCom, iSlot, 32, Convert.ToUInt32(txtbDOValue.Text, 16));
+                // The safe value is stored before the watchdog configuration is written.
+                PACNET.PAC_IO.WriteModuleSafeValueDO(hCom, iSlot, 32, Convert.ToUInt32(txtbDOValue.Text, 16));
 
-            if (chkWTDOverwrite.Checked)
-                iEnable = 1;
+                if (chkWTDOverwrite.Checked)
+                    iEnable = 1;
 
-            // The timeout is parsed as an Int16, so text outside that range or not numeric throws
-            // before the watchdog is configured.
-            iTimeout =Int16.Parse( txtbWTDTimeout.Text);
-            PACNET.PAC_IO.SetModuleWDTConfig(hCom, iSlot, 1, iTimeout, iEnable);
-
-            PACNET.UART.Close(hCom);
+                // The timeout is parsed as an Int16, so text outside that range or not numeric
+                // throws before the watchdog is configured.
+                iTimeout =Int16.Parse( txtbWTDTimeout.Text);
+                PACNET.PAC_IO.SetModuleWDTConfig(hCom, iSlot, 1, iTimeout, iEnable);
+            }
+            finally
+            {
+                PACNET.UART.Close(hCom);
+            }
         }
         private uint i = 0;
         /// <summary>

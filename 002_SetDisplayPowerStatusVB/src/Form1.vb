@@ -33,16 +33,18 @@ Partial Public Class Form1
 
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
         szFullName = "{EB91C7C9-8BF6-4a2d-9AB8-69724EED97D1}\\Windows\ddi.dll"
+        IdleState = False
     End Sub
 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
         szFullName = "{EB91C7C9-8BF6-4a2d-9AB8-69724EED97D1}\\Windows\ddi_mq200.dll"
+        IdleState = False
     End Sub
 
     Private Sub button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button3.Click
         szFullName = "BKL1:"
-        ' Set only here and never cleared; after the backlight is picked once, every later Set
-        ' Power Status run also does the D3 cycle, whatever device is selected.
+        ' Set only here, and cleared when a display model is picked, so only the backlight gets
+        ' the D3 cycle in Set Power Status.
         IdleState = True
     End Sub
 

@@ -126,8 +126,8 @@ Public Class Form1
         End If
         'close communication
         UART.Close(pnHandle)
-        ' Updated even after a failed call, which then shows 0 unless the driver wrote wdtTimeOut.
-        txtbWTDTimeout.Text = wdtTimeOut.ToString
+        ' A failed call leaves the box as it is.
+        If bRet Then txtbWTDTimeout.Text = wdtTimeOut.ToString
     End Sub
 
     ''' <summary>

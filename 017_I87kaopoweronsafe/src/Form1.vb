@@ -147,8 +147,8 @@ Public Partial Class Form1
 		'Disconnect
 		PACNET.UART.Close(hConn)
 		
-		' On failure iTimeout keeps its 0, so the box shows 0.
-		txtbWTDTimeout.Text = iTimeout.ToString()
+		' A failed read leaves the box as it is.
+		If bRtn Then txtbWTDTimeout.Text = iTimeout.ToString()
 	End Sub
 	
 	Private Sub btnRestWDT_Click(sender As Object, e As EventArgs) Handles btnRestWDT.Click

@@ -80,7 +80,7 @@ namespace pac8017HWNet
          return System.Text.Encoding.Unicode.GetString(
             System.Text.Encoding.Convert(
                System.Text.Encoding.ASCII, System.Text.Encoding.Unicode, b
-            ), 0, b.Length
+            )
          );
       }
 

@@ -53,11 +53,12 @@ Public Class Form1
             ulErrCode = ErrHandling.GetLastError()
             MessageBox.Show(CType(ulErrCode, ErrCode).ToString() + vbLf + "Error Code: 0x" + ulErrCode.ToString("X"))
 
+        Else
+            ' A failed read leaves the box as it is.
+            txtbWTDTimeout.Text = iTimeout.ToString()
         End If
 
         UART.Close(hUART)
-
-        txtbWTDTimeout.Text = iTimeout.ToString()
 
         Timer1.Enabled = True
 

@@ -43,24 +43,26 @@ Partial Public Class Form1
 		' Each click opens its own handle and closes it at the end. No handle is kept between
 		' clicks.
 		hCom = UART.Open("")
-		iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
+		Try
+			iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
 
-		iRet = Sys.GetModuleType(iSlot)
+			iRet = Sys.GetModuleType(iSlot)
 
-		Select Case iRet
-			' Only these module type codes are written to. Any other code is reported in a message
-			' and nothing is written.
-			Case &HE0, &HC0, &H80
-				' The value is parsed as hexadecimal, so "FF" becomes 255. Empty or non-hex text
-				' throws, as does anything longer than eight hex digits.
-				PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), System.Convert.ToUInt32(txtbDOValue.Text, 16))
-			Case &H81
-				PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), System.Convert.ToUInt32(txtbDOValue.Text, 16))
-			Case Else
-				MessageBox.Show("No module or module is wriong" + iRet.ToString)
-		End Select
-
-		UART.Close(hCom)
+			Select Case iRet
+				' Only these module type codes are written to. Any other code is reported in a
+				' message and nothing is written.
+				Case &HE0, &HC0, &H80
+					' The value is parsed as hexadecimal, so "FF" becomes 255. Empty or non-hex text
+					' throws, as does anything longer than eight hex digits.
+					PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), System.Convert.ToUInt32(txtbDOValue.Text, 16))
+				Case &H81
+					PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), System.Convert.ToUInt32(txtbDOValue.Text, 16))
+				Case Else
+					MessageBox.Show("No module or module is wriong" + iRet.ToString)
+			End Select
+		Finally
+			UART.Close(hCom)
+		End Try
 	End Sub
 
 	Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -73,12 +75,14 @@ Partial Public Class Form1
 		Dim hCom As IntPtr
 
 		hCom = UART.Open("")
-		iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
-		PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), 0)
+		Try
+			iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
+			PAC_IO.WriteDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), 0)
 
-		txtbDOValue.Text = "0"
-
-		UART.Close(hCom)
+			txtbDOValue.Text = "0"
+		Finally
+			UART.Close(hCom)
+		End Try
 	End Sub
 
 	Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
@@ -88,13 +92,15 @@ Partial Public Class Form1
 		Dim outValue As UInt32 = 0
 		hCom = UART.Open("")
 
-		PAC_IO.ReadDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), outValue)
+		Try
+			PAC_IO.ReadDO(hCom, iSlot, System.Convert.ToInt32(txtbDOChannels.Text), outValue)
 
-		' The "x" format gives lowercase hex with no padding, so 255 shows as "ff". This matches
-		' the hex entry field.
-		txtbReadDo.Text = outValue.ToString("x")
-
-		UART.Close(hCom)
+			' The "x" format gives lowercase hex with no padding, so 255 shows as "ff". This matches
+			' the hex entry field.
+			txtbReadDo.Text = outValue.ToString("x")
+		Finally
+			UART.Close(hCom)
+		End Try
 	End Sub
 
 	Private Sub button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button4.Click
@@ -105,15 +111,17 @@ Partial Public Class Form1
 
 		hCom = UART.Open("")
 
-		' The channel count is fixed at 32 here and does not come from txtbDOChannels.
-		PAC_IO.WriteModulePowerOnValueDO(hCom, iSlot, 32, System.Convert.ToUInt32(txtbDOValue.Text, 16))
+		Try
+			' The channel count is fixed at 32 here and does not come from txtbDOChannels.
+			PAC_IO.WriteModulePowerOnValueDO(hCom, iSlot, 32, System.Convert.ToUInt32(txtbDOValue.Text, 16))
 
-		dr = MessageBox.Show("Power on value will show after reboot." + ControlChars.Lf + "Do you want to reboot now?", "Note", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
-		If dr.ToString = "Yes" Then
-			Sys.Reboot()
-		End If
-
-		UART.Close(hCom)
+			dr = MessageBox.Show("Power on value will show after reboot." + ControlChars.Lf + "Do you want to reboot now?", "Note", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
+			If dr.ToString = "Yes" Then
+				Sys.Reboot()
+			End If
+		Finally
+			UART.Close(hCom)
+		End Try
 	End Sub
 
 	Private Sub butSetSafeValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSetSafeValue.Click
@@ -122,20 +130,22 @@ Partial Public Class Form1
 		Dim wdtTimeout As Integer = 0
 
 		hCom = UART.Open("")
-		iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
+		Try
+			iSlot = System.Convert.ToInt32(cmbDOSlot.Text)
 
-		PAC_IO.WriteModuleSafeValueDO(hCom, iSlot, 32, System.Convert.ToUInt32(txtbDOValue.Text, 16))
+			PAC_IO.WriteModuleSafeValueDO(hCom, iSlot, 32, System.Convert.ToUInt32(txtbDOValue.Text, 16))
 
-		If chkWTDOverwrite.Checked Then
-			ifWTD_Overwrite = 1
-		End If
-		' Int16.Parse limits the timeout to 32767. Larger values throw an OverflowException.
-		wdtTimeout = Int16.Parse(txtbWTDTimeout.Text)
-		' The watchdog is always enabled here. The overwrite flag is 0 or 1, taken from the check
-		' box.
-		PAC_IO.SetModuleWDTConfig(hCom, iSlot, 1, wdtTimeout, ifWTD_Overwrite)
-
-		UART.Close(hCom)
+			If chkWTDOverwrite.Checked Then
+				ifWTD_Overwrite = 1
+			End If
+			' Int16.Parse limits the timeout to 32767. Larger values throw an OverflowException.
+			wdtTimeout = Int16.Parse(txtbWTDTimeout.Text)
+			' The watchdog is always enabled here. The overwrite flag is 0 or 1, taken from the
+			' check box.
+			PAC_IO.SetModuleWDTConfig(hCom, iSlot, 1, wdtTimeout, ifWTD_Overwrite)
+		Finally
+			UART.Close(hCom)
+		End Try
 	End Sub
 
 	Private Sub butRefreshWTD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butRefreshWTD.Click
