@@ -155,8 +155,7 @@ Public Class Form1
       ' 5. The whole mask is sent each time, so the other channels keep their last requested
       ' state.
       Data += pwmStartBit(i) << i
-      ' This only advances i by one; the Max result is discarded.
-      Math.Max(Threading.Interlocked.Increment(i), i - 1)
+      i += 1
     End While
     hPort = UART.Open("")
     success = PWM.SetPWMStart(hPort, slotIndex, Data)
@@ -219,7 +218,7 @@ Public Class Form1
           lbDIs(i).Text = "OFF"
           lbDIs(i).BackColor = Color.Gray
         End If
-        Math.Max(Threading.Interlocked.Increment(i), i - 1)
+        i += 1
       End While
     End If
   End Sub
