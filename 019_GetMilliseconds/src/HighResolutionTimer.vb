@@ -1,7 +1,7 @@
 Public Class HighResolutionTimer
 
-    Public start_Renamed As Long
-    Public stop_Renamed As Long
+    Public startCount As Long
+    Public stopCount As Long
     Public frequency As Long
 
     Private Declare Auto Function QueryPerformanceCounter Lib "coredll.dll" (ByRef performanceCount As Long) As Boolean
@@ -13,23 +13,21 @@ Public Class HighResolutionTimer
     End Sub
 
     Public Sub Start()
-        QueryPerformanceCounter(start_Renamed)
+        QueryPerformanceCounter(startCount)
     End Sub
 
     ''' <summary>
     ''' Only the stop count is replaced, so repeated calls keep measuring from the same Start.
     ''' </summary>
     Public Sub [Stop]()
-        QueryPerformanceCounter(stop_Renamed)
+        QueryPerformanceCounter(stopCount)
 
     End Sub
 
     ReadOnly Property ElapsedTime() As Single
         Get
-            Dim elaps As Single
             ' Ticks to milliseconds: 7,159,090 ticks at 3,579,545 per second give 2000.
-            elaps = ((stop_Renamed - start_Renamed) * (1000.0!)) / frequency
-            Return elaps
+            Return (stopCount - startCount) * 1000.0! / frequency
         End Get
     End Property
 
