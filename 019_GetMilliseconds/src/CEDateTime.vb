@@ -111,9 +111,9 @@ Public Class CEDateTime
 
         ' Rounds the average away from zero: a total of 5 over 3 seconds adds 2.
         If tot_offset < 0 Then
-            m_offset += CInt(Fix(Math.Floor(tot_offset / CSng(seconds))))
+            m_offset += CInt(Math.Floor(tot_offset / CSng(seconds)))
         Else
-            m_offset += CInt(Fix(Math.Ceiling(tot_offset / CSng(seconds))))
+            m_offset += CInt(Math.Ceiling(tot_offset / CSng(seconds)))
         End If
         ' Wrapped back into 0 to 999, so Now's millisecond stays in range.
         m_offset = (m_offset + 1000) Mod 1000
