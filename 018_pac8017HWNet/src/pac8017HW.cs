@@ -10,7 +10,7 @@ namespace pac8017HWNet
       /// Each EntryPoint must match the exported symbol exactly. The two averaging reads export
       /// under pac_i8017H_, not pac_i8017HW_.
       /// </summary>
-      private class LANNOTRA
+      private class NativeMethods
       {
          private const string lib = "pac_i8017HW.dll";
 
@@ -71,7 +71,7 @@ namespace pac8017HWNet
 
       public static short LibVersion()
       {
-         return LANNOTRA.pac_i8017HW_GetLibVersion();
+         return NativeMethods.pac_i8017HW_GetLibVersion();
       }
 
       /* for private usage */
@@ -94,7 +94,7 @@ namespace pac8017HWNet
 
       public static short FirmwareVersion(int slot, ref short firmware)
       {
-         return LANNOTRA.pac_i8017HW_GetFirmwareVersion(
+         return NativeMethods.pac_i8017HW_GetFirmwareVersion(
             slot, ref firmware
          );
       }
@@ -104,14 +104,14 @@ namespace pac8017HWNet
          // The native call writes into this buffer with no length argument, so it must be at least
          // as large as anything the library writes.
          byte[] libDate = new byte[32];
-         LANNOTRA.pac_i8017HW_GetLibDate(libDate);
+         NativeMethods.pac_i8017HW_GetLibDate(libDate);
 
          return AscArr2Str(libDate); 
       }
 
       public static short Init(int slot)
       {
-         return LANNOTRA.pac_i8017HW_Init(slot);
+         return NativeMethods.pac_i8017HW_Init(slot);
       }
  
       /// <summary>
@@ -120,7 +120,7 @@ namespace pac8017HWNet
       /// </summary>
       public static short ReadAI(int slot, int ch, int gain, ref float fValue)
       {
-         return LANNOTRA.pac_i8017HW_ReadAI(slot, ch, gain, ref fValue);
+         return NativeMethods.pac_i8017HW_ReadAI(slot, ch, gain, ref fValue);
       }
 
       /// <summary>
@@ -130,7 +130,7 @@ namespace pac8017HWNet
          int slot, int ch, int gain, ref short hex16Bit
       )
       {
-         return LANNOTRA.pac_i8017HW_ReadAIHex(
+         return NativeMethods.pac_i8017HW_ReadAIHex(
             slot, ch, gain, ref hex16Bit
          );
       }
@@ -142,7 +142,7 @@ namespace pac8017HWNet
          int slot, int ch, int gain, UInt16 averageCnt, ref float fValue
       )
       {
-         return LANNOTRA.pac_i8017H_ReadAI_AVG(
+         return NativeMethods.pac_i8017H_ReadAI_AVG(
             slot, ch, gain, averageCnt, ref fValue
          );
       }
@@ -151,14 +151,14 @@ namespace pac8017HWNet
          int slot, int ch, int gain, UInt16 averageCnt, ref short hex16Bit
       )
       {
-         return LANNOTRA.pac_i8017H_ReadAIHex_AVG(
+         return NativeMethods.pac_i8017H_ReadAIHex_AVG(
             slot, ch, gain, averageCnt, ref hex16Bit 
          );
       }
 
       public static short SingleEndJumper(int slot, ref short selJumper)
       {
-         return LANNOTRA.pac_i8017HW_GetSingleEndJumper(slot, ref selJumper); 
+         return NativeMethods.pac_i8017HW_GetSingleEndJumper(slot, ref selJumper); 
       }
 
       /// <summary>
@@ -168,14 +168,14 @@ namespace pac8017HWNet
          int slot, int gain, ref UInt16 gainValue, ref Int16 offsetValue
       )
       {
-         return LANNOTRA.pac_i8017HW_ReadGainOffset_Info(
+         return NativeMethods.pac_i8017HW_ReadGainOffset_Info(
             slot, gain, ref gainValue, ref offsetValue
          ); 
       }
 
       public static short SetLED(int slot, uint led)
       {
-         return LANNOTRA.pac_i8017HW_SetLED(slot, led);
+         return NativeMethods.pac_i8017HW_SetLED(slot, led);
       }
    }
 }
