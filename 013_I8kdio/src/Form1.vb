@@ -31,7 +31,7 @@ Partial Public Class Form1
         Dim _slot As Integer = CInt(Me.cmbSlot.Text)
         Dim _channel As Integer = CInt(Me.txtDOChannel.Text)
         ' An all-zero pattern switches every output of the module off.
-        Dim _rslt As Boolean = PACNET.PAC_IO.WriteDO(0, _slot, _channel, CUInt(0))
+        Dim _rslt As Boolean = PACNET.PAC_IO.WriteDO(0, _slot, _channel, 0)
         If _rslt = False Then
             Dim _errorvalue As UInt32 = PACNET.ErrHandling.GetLastError()
             MessageBox.Show(CType(_errorvalue, PACNET.ErrCode).ToString() + vbLf + "Error Code: 0x" + _errorvalue.ToString("X"))

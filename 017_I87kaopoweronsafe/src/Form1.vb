@@ -112,7 +112,7 @@ Public Partial Class Form1
 		Dim hConn As IntPtr = PACNET.UART.Open("")
 		
 		'Configure WDT
-		Dim bRtn As Boolean = PACNET.PAC_IO.SetModuleWDTConfig(hConn, iSlot, CShort(1), iTimeout, 0)
+		Dim bRtn As Boolean = PACNET.PAC_IO.SetModuleWDTConfig(hConn, iSlot, 1, iTimeout, 0)
 		If (Not bRtn) Then
 			Dim errCode As UInt32 = PACNET.ErrHandling.GetLastError()
 			Dim text As String = CType(errCode, PACNET.ErrCode).ToString() & vbLf & "Error Code: 0x" & errCode.ToString("X")

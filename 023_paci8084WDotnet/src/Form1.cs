@@ -590,7 +590,7 @@ namespace pac_i8084W_Dotnet
 			// Formats the version as four uppercase hex digits, zero-padded; 0x105 shows as
 			// "0105".
 			txtLibVer.Text = String.Format( "{0:X4}" , pac8084W.LibVersion() );
-			txtLibDate.Text= (string)pac8084W.LibDate();
+			txtLibDate.Text= pac8084W.LibDate();
 		}
 
 

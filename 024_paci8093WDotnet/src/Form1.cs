@@ -135,7 +135,7 @@ namespace pac_i8093W_Dotnet
         private void btnSetMode_Click(object sender, System.EventArgs e)
         {
             // The mode value is the list position: 0 Stop, 1 CW/CCW, 2 Dir/Pulse, 3 A/B Phase.
-            int mode = (Int16)cboMode.SelectedIndex;
+            int mode = cboMode.SelectedIndex;
 
             for (int i = 0; i < 3; i++)
             {
