@@ -39,15 +39,13 @@ Public Class Form1
 	Private Sub txtInit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles txtInit.Click
         DIM iRet as Integer
 		DIM dwErr as UInt32
-        Dim b as Byte = 0
 
         ' The combo index is the slot number, 0 to 7.
         iSlot = cmbSlot.SelectedIndex
         dim iTriggerType as Integer = cmbTriggerType.SelectedIndex
         Dim check As Integer = 97
 
-        b = 10
-        Backplane.pac_EnableRetrigger(b)
+        Backplane.pac_EnableRetrigger(10)
 
         ' Counts are cleared before Init, so a restart after Stop begins from zero.
         TotalCnt = 0

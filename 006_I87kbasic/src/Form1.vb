@@ -6,9 +6,8 @@ Public Class Form1
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
-        Dim str As String = ""
         Dim ulErrCode As UInteger
-        hPort = UART.Open(str)
+        hPort = UART.Open("")
         ' A handle of -1 means the open failed, and the buttons stay as they were.
         If hPort = New IntPtr(-1) Then
             ulErrCode = ErrHandling.GetLastError()
@@ -30,7 +29,6 @@ Public Class Form1
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Dim resStr As Byte()
-        Dim cmdStr As String
         Dim ulErrCode As UInteger
         Dim bRet As Boolean
         ' ReDim takes the upper bound, so this buffer holds 21 bytes and resStr.Length passes 21.

@@ -76,8 +76,6 @@ Public Class MainForm
 	End Sub
 
 	Private Sub I87k_DIO()
-		Dim State(15) As Integer
-
 		' The first location is on for 1 s; the second switches on just before the first goes off,
 		' then stays on 2 s.
 		PACDIO.SetBitString("ON", _Locations(0), _DioSS)

@@ -192,8 +192,6 @@ Public Partial Class Form1
 	Private Sub btnReadPower_Click(sender As Object, e As EventArgs) Handles btnReadPower.Click
 		'Variable declaration
 		Dim sCMD As String
-		Dim byCMD As Byte() = New Byte(19) {}
-		Dim byCMD2 As Byte() = New Byte(19) {}
 		' The reply is written into byRCV, and its length is passed as the receive buffer size.
 		Dim byRCV As Byte() = New Byte(59) {}
 		
