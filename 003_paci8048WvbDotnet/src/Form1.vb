@@ -43,7 +43,7 @@ Public Class Form1
         ' The combo index is the slot number, 0 to 7.
         iSlot = cmbSlot.SelectedIndex
         dim iTriggerType as Integer = cmbTriggerType.SelectedIndex
-        Dim check As Integer = 97
+        Dim intLowPriority As Integer = 97
 
         Backplane.pac_EnableRetrigger(10)
 
@@ -80,7 +80,7 @@ Public Class Form1
 
             myCallback = New PAC_CALLBACK_FUNC(AddressOf Interrupt_Fun)
 
-            pac8048W.InstallISR(iSlot, myCallback , check  )
+            pac8048W.InstallISR(iSlot, myCallback , intLowPriority  )
 
             ' InstallISR reports failure only through pac_GetLastError. On any nonzero code the
             ' buttons stay unchanged, so Init can be tried again.

@@ -8,18 +8,18 @@ Public Class Form1
     Dim DOLowLatchValue As UInt32
     Private Sub btnReadDIOValue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadDIOValue.Click
         Dim hUart As IntPtr
-        Dim Stack As Int32
+        Dim Slot As Int32
         Dim DIChannel As Int32
         Dim DOChannel As Int32
         Dim status As Boolean
 
         ' Slot and channel text are converted implicitly to Int32, so an empty or non-numeric
         ' entry throws here, before the port is opened.
-        Stack = cmbSlot.Text
+        Slot = cmbSlot.Text
         DIChannel = txtDIChannel.Text
         DOChannel = txtDOChannel.Text
         hUart = UART.Open("")
-        status = PAC_IO.ReadDIO(hUart, Stack, DIChannel, DOChannel, DIValue, DOValue)
+        status = PAC_IO.ReadDIO(hUart, Slot, DIChannel, DOChannel, DIValue, DOValue)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
             MessageBox.Show(CType(Rc, PACNET.ErrCode).ToString & vbLf & "Error Code: 0x" & Rc.ToString("X"))
@@ -30,7 +30,7 @@ Public Class Form1
         txtDOValue.Text = DOValue.ToString("X")
 
         'High latch value
-        status = PAC_IO.ReadDIOLatch(hUart, Stack, DIChannel, DOChannel, 1, DIHighLatchValue, DOHighLatchValue)
+        status = PAC_IO.ReadDIOLatch(hUart, Slot, DIChannel, DOChannel, 1, DIHighLatchValue, DOHighLatchValue)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
             MessageBox.Show(CType(Rc, PACNET.ErrCode).ToString & vbLf & "Error Code: 0x" & Rc.ToString("X"))
@@ -43,7 +43,7 @@ Public Class Form1
         DOHighLatchValue = 0
 
         ' 0 selects the low latch, where the call above passes 1 for the high latch.
-        status = PAC_IO.ReadDIOLatch(hUart, Stack, DIChannel, DOChannel, 0, DILowLatchValue, DOLowLatchValue)
+        status = PAC_IO.ReadDIOLatch(hUart, Slot, DIChannel, DOChannel, 0, DILowLatchValue, DOLowLatchValue)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
             MessageBox.Show(CType(Rc, PACNET.ErrCode).ToString & vbLf & "Error Code: 0x" & Rc.ToString("X"))
@@ -55,14 +55,14 @@ Public Class Form1
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
 
-        Dim Stack As Int32
+        Dim Slot As Int32
         Dim hUart As IntPtr
         Dim status As Boolean
-        Stack = cmbSlot.Text
+        Slot = cmbSlot.Text
 
         hUart = UART.Open("")
 
-        status = PAC_IO.ClearDIOLatch(hUart, Stack)
+        status = PAC_IO.ClearDIOLatch(hUart, Slot)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
             MessageBox.Show(CType(Rc, PACNET.ErrCode).ToString & vbLf & "Error Code: 0x" & Rc.ToString("X"))
@@ -78,19 +78,19 @@ Public Class Form1
     End Sub
 
     Private Sub btnWriteDo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWriteDo.Click
-        Dim Stack As Int32
+        Dim Slot As Int32
         Dim DOChannel As Int32
         Dim WriteValue As UInt32
         Dim hUart As IntPtr
         Dim status As Boolean
-        Stack = cmbSlot.Text
+        Slot = cmbSlot.Text
         DOChannel = txtDOChannel.Text
         ' Parses the text as hex, with no prefix needed: "1A" gives 26. Non-hex text or more than
         ' eight hex digits throws before the port is opened.
         WriteValue = Convert.ToUInt32(txtDOWriteValue.Text, 16)
         hUart = UART.Open("")
 
-        status = PAC_IO.WriteDO(hUart, Stack, DOChannel, WriteValue)
+        status = PAC_IO.WriteDO(hUart, Slot, DOChannel, WriteValue)
         If Not status Then
             Dim Rc As UInt32 = PACNET.ErrHandling.GetLastError
             MessageBox.Show(CType(Rc, PACNET.ErrCode).ToString & vbLf & "Error Code: 0x" & Rc.ToString("X"))

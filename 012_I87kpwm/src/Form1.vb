@@ -17,8 +17,8 @@ Public Class Form1
   Private Sub btnSavePWM_Click(ByVal sender As Object, _
                             ByVal e As System.EventArgs) Handles btnSavePWM.Click
     hPort = UART.Open("")
-    Dim b As Boolean = PWM.SavePWMConfig(hPort, slotIndex)
-    If (b = False) Then
+    Dim success As Boolean = PWM.SavePWMConfig(hPort, slotIndex)
+    If (success = False) Then
       Dim errorCode As UInteger
       Dim lastError As ErrCode
       errorCode = ErrHandling.GetLastError

@@ -599,10 +599,10 @@ namespace pac_i8084W_Dotnet
 			int i;
 			// The mode IDs are the same combo indexes that btnRead_Click switches on, so a read
 			// matches the set mode only while the combo selection stays unchanged.
-			Int16 tmp= (Int16)cboRange.SelectedIndex;
+			Int16 funModeID= (Int16)cboRange.SelectedIndex;
 			for ( i=0; i<8; i++ )
 			{
-				pac8084W.SetChannelMode(slotIndex, i, tmp);
+				pac8084W.SetChannelMode(slotIndex, i, funModeID);
 				// Each channel's counter is cleared right after its mode changes, so reads start
 				// from zero under the new mode.
 				pac8084W.ClrCnt(slotIndex, i);

@@ -102,19 +102,19 @@ namespace pac_i8093W_Dotnet
         private void btnInit_Click(object sender, System.EventArgs e)
         {
             Int16 wRetVal = -1;
-            Int16 b = -1;  
+            Int16 slot = -1;  
 
-            b = (Int16) cboSlotIndex.SelectedIndex;
+            slot = (Int16) cboSlotIndex.SelectedIndex;
 
             // Init returns 0 when a card answers at the chosen slot; any other value leaves the
             // previous slotIndex in place.
-            wRetVal = pac8093W.Init(b);
+            wRetVal = pac8093W.Init(slot);
 
             if (wRetVal == 0)
             {
                 // slotIndex changes only after a successful Init, so every later card call goes to
                 // the slot that answered.
-                slotIndex = b;
+                slotIndex = slot;
                 // The version is shown as four hex digits, for example 0x0105 becomes "0105".
                 txtLibVer.Text = System.String.Format("{0:X4}", pac8093W.LibVersion());
                 txtLibDate.Text = pac8093W.LibDate();
@@ -128,7 +128,7 @@ namespace pac_i8093W_Dotnet
             }
             else
             {
-                System.Windows.Forms.MessageBox.Show("No 8093W found at slot " + b.ToString());
+                System.Windows.Forms.MessageBox.Show("No 8093W found at slot " + slot.ToString());
             }
         }
 
