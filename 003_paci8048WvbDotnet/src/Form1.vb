@@ -13,10 +13,10 @@ Public Class Form1
 	''' </summary>
 	Dim TotalCnt As UInt32
 	''' <summary>
-	''' Eight entries, indices 0 to 7, one per channel; ChannelMax must stay equal to this length.
+	''' One entry per channel, indices 0 to ChannelMax - 1.
 	''' </summary>
-	Dim RisingEdgeCnt(7) As UInt32
-	Dim FallingEdgeCnt(7) As UInt32
+	Dim RisingEdgeCnt(ChannelMax - 1) As UInt32
+	Dim FallingEdgeCnt(ChannelMax - 1) As UInt32
 	Dim SecondCnt As UInt32 = 0
 	''' <summary>
 	''' A field, so the collector keeps the delegate that the installed ISR calls.
