@@ -13,7 +13,7 @@ Partial Public Class Form1
 
     Public Shared Sub Main()
         Application.Run(My.Forms.Form1)
-    End Sub 'Main 
+    End Sub
 
     ''' <summary>
     ''' Device the power calls act on. The form's Load handler sets it to the ddi.dll driver, so
